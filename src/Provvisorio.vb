@@ -1,0 +1,234 @@
+' Dichiarazioni provvisorie, solo per la compilazione: i tipi che le issue successive scrivono per
+' davvero. Nessun comportamento; ogni issue toglie da qui i tipi che scrive.
+Imports System.Data.OleDb
+
+Public Class ClsClima
+    Public Alt As Double
+    Public Comune As String = ""
+    Public ConnCli As OleDbConnection
+    Public Drisc As Integer
+    Public GG As Double
+    Public IDcomune As Integer
+    Public Ims As Double
+    Public IndGG As Byte
+    Public IndNorma As Byte
+    Public Irr(12, 8) As Double
+    Public Irrg(24, 8) As Double
+    Public LatGr As Integer
+    Public LatMin As Integer
+    Public LongGr As Integer
+    Public LongMin As Integer
+    Public Press(12) As Double
+    Public Prov As String = ""
+    Public Regione As String = ""
+    Public risc(12) As Double
+    Public Sigla As String = ""
+    Public SiglaRif As String = ""
+    Public Te(12) As Double
+    Public TempOraEst(24) As Double
+    Public Tme As Double
+    Public TmeRisc As Double
+    Public Tprog As Double
+    Public Urel(12) As Double
+    Public Vvent(12) As Double
+    Public Zc As String = ""
+End Class
+
+Public Class ClsCondSup
+    Public bDefault As Byte
+    Public Btr As Double
+    Public controTerra As New ClsControTerra
+    Public FattTemp100(12) As Double
+    Public FattTemp80(12) As Double
+    Public FrsiMax100 As Double
+    Public FrsiMax80 As Double
+    Public G As Double
+    Public IndClass As Byte
+    Public IndMese100 As Integer
+    Public IndMese80 As Integer
+    Public Nconst As Byte
+    Public Pe(12) As Double
+    Public PhiI As Double
+    Public Pi(12) As Double
+    Public ResMin100 As Double
+    Public ResMin80 As Double
+    Public RicAria As Double
+    Public RicAria0 As Double
+    Public RicAria1 As Double
+    Public Te(12) As Double
+    Public Ti(12) As Double
+    Public Tint As Double
+    Public TipoAmbNrisc As Byte
+    Public TipoCalcSup As Byte
+    Public TsupMin100(12) As Double
+    Public TsupMin80(12) As Double
+    Public URe(12) As Double
+    Public URi(12) As Double
+    Public Vol As Double
+    Public Sub New(clima As ClsClima)
+    End Sub
+    Public Sub Salva(cnn As OleDbConnection, IDpar As Integer)
+    End Sub
+End Class
+
+Public Class ClsControTerra
+    Public Spess As Double
+    Public Umuro As Double
+    Public Upav As Double
+    Public UpavSosp As Double
+    Default Public ReadOnly Property Item(orient As Integer) As Double
+        Get
+            Return 0
+        End Get
+    End Property
+End Class
+
+Public Class ClsInterfaccia
+    Public bCond As Boolean
+    Public Gc(120) As Double
+    Public Ma(120) As Double
+    Public MaMax As Double
+    Public t1 As Double
+End Class
+
+Public Class ClsGlaser
+    Public interfacce As New List(Of ClsInterfaccia)
+    Public MaAnno As Boolean
+    Public MaMax As Double
+    Public NrMesi As Integer
+    Public Parete As ClsParetePan
+    Public Sub New(parete As ClsParetePan)
+    End Sub
+    Public Sub CalcCond()
+    End Sub
+    Public Sub CalcTempoAsciug()
+    End Sub
+End Class
+
+Public Class ClsParetePan
+    Public bCond As Byte
+    Public bGrafMese(12) As Byte
+    Public BmuffaSup As Byte
+    Public BsupE As Integer
+    Public BsupI As Integer
+    Public Bvent As Integer
+    Public Chi As Double
+    Public CondSup As ClsCondSup
+    Public descr As String = ""
+    Public indBagnato As Integer
+    Public MassaSup As Double
+    Public MassaSupInt As Double
+    Public materiali As New ObjectModel.Collection(Of ClsMateriale)
+    Public Orient As Integer
+    Public ParInerz As New ClsParamInerz
+    Public Rse As Double
+    Public RseEst As Double
+    Public Rsi As Double
+    Public RsiEst As Double
+    Public Spess As Double
+    Public U As Double
+    Public Uest As Double
+    Public Yie As Double
+    Public Sub New(clima As ClsClima)
+    End Sub
+    Public Sub Apri(cnn As OleDbConnection, tabPareti As String, tabMat As String, campoID As String, ID As Integer, x As String)
+    End Sub
+    Public Sub Salva(cnn As OleDbConnection, tabPareti As String, tabMat As String, campoID As String, ID As Integer, x As String, flag As Integer)
+    End Sub
+    Public Sub CreaTabella(cnn As OleDbConnection, tabPareti As String, tabMat As String, campoID As String, x As String)
+    End Sub
+    Public Sub CalcU()
+    End Sub
+    Public Sub CalcMassaSup()
+    End Sub
+    Public Sub CalcF()
+    End Sub
+    Public Function Clone() As ClsParetePan
+        Return Nothing
+    End Function
+End Class
+
+Public Class ClsTempEst
+    Public Alpha As Double
+    Public Birr As Byte
+    Public Fa As Double
+    Public Orient As Integer
+    Public Phi As Double
+    Public TsupEst(24) As Double
+    Public TsupInt(24) As Double
+    Public Sub New(parete As ClsParetePan)
+    End Sub
+End Class
+
+Public Module ZenvozoRif
+    Public Urif(1, 2) As Double
+    Public Ulim(1, 2) As Double
+    Public Udetr(1, 2) As Double
+    Public Sub DefUrif(zc As String, flag As Integer)
+    End Sub
+    Public Sub DefUlim(zc As String, regione As String, flag As Integer)
+    End Sub
+    Public Sub DefUdetr(zc As String)
+    End Sub
+End Module
+
+Public Module modGraf
+    Public Sub GraficoUrsa(pic As PictureBox, parete As ClsParetePan, m1 As Integer, m2 As Integer, m3 As Integer, m4 As Integer, flag As Integer, file As String, w As Integer, h As Integer, scala As Integer)
+    End Sub
+    Public Sub GrafInterf(pic As PictureBox, VAP As ClsGlaser, m1 As Integer, m2 As Integer, m3 As Integer, m4 As Integer)
+    End Sub
+    Public Sub GrafBagnato(pic As PictureBox, parete As ClsParetePan, indBagnato As Integer, m1 As Integer, m2 As Integer, m3 As Integer, m4 As Integer)
+    End Sub
+    Public Sub GrafGlaser(mese As Integer, pic As PictureBox, VAP As ClsGlaser, file As String, w As Integer, h As Integer)
+    End Sub
+    Public Sub GraficoCond(pic As PictureBox, VAP As ClsGlaser, file As String, w As Integer, h As Integer)
+    End Sub
+    Public Sub GraficoTE(pic As PictureBox, te As ClsTempEst, file As String, w As Integer, h As Integer)
+    End Sub
+End Module
+
+Public Class FrmApriPar
+    Inherits Form
+    Public parete As ClsParetePan
+End Class
+
+Public Class FrmArchMat
+    Inherits Form
+End Class
+
+Public Class FrmClimaInt
+    Inherits Form
+End Class
+
+Public Class FrmControTerra
+    Inherits Form
+    Public IDpar As Integer
+End Class
+
+Public Class FrmFattTemp
+    Inherits Form
+    Public IDpar As Integer
+End Class
+
+Public Class FrmPress
+    Inherits Form
+    Public IDpar As Integer
+End Class
+
+Public Class FrmSelRel
+    Inherits Form
+    Public IDpar As Integer
+End Class
+
+Public Class frmPosiz
+    Inherits Form
+    Public orient As Integer
+    Public bSupE As Integer
+    Public bSupI As Integer
+End Class
+
+Public Class frmSalvaProgToArch
+    Inherits Form
+    Public lblSalva As New Label
+    Public R As Integer
+End Class
