@@ -69,6 +69,11 @@ Public Class ClsCondSup
     End Sub
     Public Sub Salva(cnn As OleDbConnection, IDpar As Integer)
     End Sub
+    Public Sub Calcola(Optional bSupE As Integer = 4)
+    End Sub
+    Public Function Clone() As ClsCondSup
+        Return Nothing
+    End Function
 End Class
 
 Public Class ClsControTerra
@@ -81,6 +86,9 @@ Public Class ClsControTerra
             Return 0
         End Get
     End Property
+    Public Function Clone() As ClsControTerra
+        Return Nothing
+    End Function
 End Class
 
 Public Class ClsInterfaccia
