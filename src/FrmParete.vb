@@ -383,10 +383,11 @@ Public Class FrmParete
         If provDato <> "ursa" Then
             mat.Spess = Val(ZenvozoUtil.VirgPunto(txtSpess.Text))
 
-            ' Air cavities take the element's orientation and both emissivities; the opening area
-            ' is stored only when mat.Vent is 1.
+            ' Air cavities take the element's orientation, capped at 1 as in
+            ' CboOrient_SelectedIndexChanged, and both emissivities; the opening area is stored
+            ' only when mat.Vent is 1.
             If mat.cat = "INA" Then
-                mat.Orient = parete.Orient
+                mat.Orient = Math.Min(parete.Orient, 1)
                 mat.EpsEst = Val(ZenvozoUtil.VirgPunto(txtEpsEst.Text))
                 mat.EpsInt = Val(ZenvozoUtil.VirgPunto(txtEpsInt.Text))
                 If mat.Vent = 1 Then
@@ -643,15 +644,15 @@ Public Class FrmParete
 
     ''' <summary>
     ''' Activated fires on every return to the form, so the element is reloaded and the combos and
-    ''' grids are rebuilt each time. While IDpar is past the end of prog.pareti, each activation
-    ''' creates a new ClsParetePan.
+    ''' grids are rebuilt each time. IDpar 0 (the Progetto menu opens the editor without one) or
+    ''' past the end of prog.pareti adds a new ClsParetePan to it, so later activations find it.
     ''' </summary>
     Private Sub FrmParete_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        If IDpar <= prog.pareti.Count Then
-            parete = prog.pareti(IDpar - 1)
-        Else
-            parete = New ClsParetePan(prog.clima)
+        If IDpar < 1 Or IDpar > prog.pareti.Count Then
+            prog.pareti.Add(New ClsParetePan(prog.clima) With {.descr = "Nuova stratigrafia"})
+            IDpar = prog.pareti.Count
         End If
+        parete = prog.pareti(IDpar - 1)
         Carica()
     End Sub
 
@@ -662,7 +663,9 @@ Public Class FrmParete
             Dim cella As DataGridViewCell = grdStrati.Rows(e.RowIndex).Cells(e.ColumnIndex)
             ZenvozoForm.ValCella(cella.Value, 0, 1000, 0)
             parete.materiali(e.RowIndex - 1).Spess = Val(ZenvozoUtil.VirgPunto(grdStrati.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString))
-            AggiornaDati()
+            ' AggiornaDati rebuilds the rows, so it runs once the grid has ended the edit: Mono's
+            ' EndEdit still uses the edited cell after this event.
+            BeginInvoke(New MethodInvoker(AddressOf AggiornaDati))
         End If
     End Sub
 

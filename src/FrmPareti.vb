@@ -148,8 +148,8 @@ Public Class FrmPareti
                 Case 8
                     If MessageBox.Show("Eliminare la struttura '" & prog.pareti(IDpar - 1).descr & "'?", "Elimina", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
                         ' The list, the grid and the tree must stay in step. After removing the
-                        ' node, later nodes and their first two children are renumbered to their
-                        ' new 1-based positions.
+                        ' node, later nodes and all their children are renumbered to their new
+                        ' 1-based positions.
                         prog.pareti.RemoveAt(IDpar - 1)
                         Aggiorna()
                         With FrmMainPan.trvProg.Nodes(0).Nodes("ndPareti")
@@ -157,7 +157,7 @@ Public Class FrmPareti
                             For i = IDpar - 1 To prog.pareti.Count - 1
                                 .Nodes(i).Tag = i + 1
                                 If .Nodes(i).Nodes.Count > 0 Then
-                                    For j = 0 To 1
+                                    For j = 0 To .Nodes(i).Nodes.Count - 1
                                         .Nodes(i).Nodes(j).Tag = i + 1
                                     Next
                                 End If

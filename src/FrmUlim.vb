@@ -62,18 +62,18 @@ Public Class FrmUlim
 
             ' These two boundary combinations use a fixed 0.8 in both rows instead of the zone
             ' tables.
-            If (parete.BsupE = 0 And parete.BsupI = 0) Or (parete.BsupE = 1 And parete.BsupI = 4) Then
+            If (parete.BsupE = 0 And parete.BsupI = 0) Or (parete.BsupI = 1 And parete.BsupE = 4) Then
                 .Rows.Item(0).Cells.Item(0).Value = 0.8
                 .Rows.Item(1).Cells.Item(0).Value = 0.8
             Else
                 DefUrif(prog.clima.Zc, 0)
-                ' Orient 0, 1 and -1 select column 0, 1 and 2 of the table. Its first index
-                ' matches the grid row.
+                ' Orient 0, 1 or more (walls) and -1 select column 0, 1 and 2 of the table. Its
+                ' first index matches the grid row.
                 Select Case parete.Orient
                     Case 0
                         .Rows.Item(0).Cells.Item(0).Value = Urif(0, 0)
                         .Rows.Item(1).Cells.Item(0).Value = Urif(1, 0)
-                    Case 1
+                    Case Is >= 1
                         .Rows.Item(0).Cells.Item(0).Value = Urif(0, 1)
                         .Rows.Item(1).Cells.Item(0).Value = Urif(1, 1)
                     Case -1
@@ -147,7 +147,7 @@ Public Class FrmUlim
                 .Rows(1).HeaderCell.Value = "Dal 1°gennaio 2017/19/21"
             End If
 
-            If (parete.BsupE = 0 And parete.BsupI = 0) Or (parete.BsupE = 1 And parete.BsupI = 4) Then
+            If (parete.BsupE = 0 And parete.BsupI = 0) Or (parete.BsupI = 1 And parete.BsupE = 4) Then
                 .Rows.Item(0).Cells.Item(0).Value = 0.8
                 .Rows.Item(1).Cells.Item(0).Value = 0.8
             Else
@@ -156,7 +156,7 @@ Public Class FrmUlim
                     Case 0
                         .Rows.Item(0).Cells.Item(0).Value = Ulim(0, 0)
                         .Rows.Item(1).Cells.Item(0).Value = Ulim(1, 0)
-                    Case 1
+                    Case Is >= 1
                         .Rows.Item(0).Cells.Item(0).Value = Ulim(0, 1)
                         .Rows.Item(1).Cells.Item(0).Value = Ulim(1, 1)
                     Case -1
@@ -175,7 +175,7 @@ Public Class FrmUlim
                     Case 0
                         .Rows.Item(0).Cells.Item(0).Value = Udetr(0, 0)
                         .Rows.Item(1).Cells.Item(0).Value = Udetr(1, 0)
-                    Case 1
+                    Case Is >= 1
                         .Rows.Item(0).Cells.Item(0).Value = Udetr(0, 1)
                         .Rows.Item(1).Cells.Item(0).Value = Udetr(1, 1)
                     Case -1

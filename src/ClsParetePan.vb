@@ -1,0 +1,198 @@
+Imports System.Collections.ObjectModel
+Imports System.Data.OleDb
+
+''' <summary>
+''' Una struttura (parete, copertura, pavimento o solaio): gli strati dall'esterno (indice 0) verso
+''' l'interno, le condizioni ai due lati e i risultati. prog.pareti le contiene; IDpar = posizione + 1.
+''' </summary>
+Public Class ClsParetePan
+    Public descr As String = ""
+    Public materiali As New Collection(Of ClsMateriale)
+    ''' <summary>Lato interno: 0 riscaldato, 1 non riscaldato.</summary>
+    Public BsupI As Integer
+    Private mOrient As Integer = 1
+    Private mBsupE As Integer = 4
+    ''' <summary>
+    ''' Resistenze superficiali [m²K/W], estive con Est. Cambiare Orient o BsupE le riporta ai valori
+    ''' della norma; quelle invernali si possono poi modificare.
+    ''' </summary>
+    Public Rsi, Rse, RsiEst, RseEst As Double
+    ''' <summary>Trasmittanza invernale ed estiva [W/m²K], spessore [m], capacità termica totale [kJ/m²K].</summary>
+    Public U, Uest, Spess, Chi As Double
+    ''' <summary>Massa superficiale e massa superficiale esclusi gli intonaci (cat INT) [kg/m²].</summary>
+    Public MassaSup, MassaSupInt As Double
+    ''' <summary>Numero (da 1) dello strato d'aria fortemente ventilato, 0 se non c'è: gli strati più esterni non contano.</summary>
+    Public Bvent As Integer
+    Public ParInerz As New ClsParamInerz
+    ''' <summary>Condizioni interne e verifiche superficiali della struttura; non è mai Nothing.</summary>
+    Public CondSup As ClsCondSup
+    ''' <summary>Esiti scritti dalle verifiche: condensa interstiziale 0/1/2, muffa 1 = non verificata, strato bagnato (da 1), mesi del diagramma di Glaser (1..12).</summary>
+    Public bCond As Byte
+    Public BmuffaSup As Byte
+    Public indBagnato As Integer
+    Public bGrafMese(12) As Byte
+
+    ''' <summary>Una struttura nuova segue le condizioni interne del progetto.</summary>
+    Public Sub New(clima As ClsClima)
+        CondSup = prog.condInt.Clone()
+        AggRes()
+    End Sub
+
+    ''' <summary>1..8 parete esposta a S, SE, E, NE, N, NO, O, SO (ZenvozoUtil.Orient); 0 soffitto o copertura; -1 pavimento; -2 solaio interno.</summary>
+    Public Property Orient As Integer
+        Get
+            Return mOrient
+        End Get
+        Set(value As Integer)
+            If value = mOrient Then Exit Property
+            mOrient = value
+            AggRes()
+        End Set
+    End Property
+
+    ''' <summary>Lato esterno: 0 riscaldato, 1 non riscaldato, 2 terreno, 3 vespaio aerato, 4 esterno.</summary>
+    Public Property BsupE As Integer
+        Get
+            Return mBsupE
+        End Get
+        Set(value As Integer)
+            If value = mBsupE Then Exit Property
+            mBsupE = value
+            AggRes()
+        End Set
+    End Property
+
+    ''' <summary>Trasmittanza periodica con cui si verificano i limiti (valori invernali di ParInerz).</summary>
+    Public ReadOnly Property Yie As Double
+        Get
+            Return ParInerz.Yie
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Resistenze superficiali di UNI EN ISO 6946 (prospetto 7): 0.10 flusso ascendente (soffitto),
+    ''' 0.13 orizzontale (pareti, e il solaio interno dove il flusso è nullo), 0.17 discendente
+    ''' (pavimento); d'estate il flusso di soffitti e pavimenti si inverte. Rse è 0.04 verso
+    ''' l'esterno e il terreno (UNI EN ISO 13370 la comprende nello spessore equivalente), mentre
+    ''' verso un altro ambiente o un vespaio vale quanto Rsi.
+    ''' </summary>
+    Private Sub AggRes()
+        Rsi = RsFlusso(mOrient)
+        RsiEst = RsFlusso(If(mOrient < 1, -1 - mOrient, mOrient))
+        If mBsupE = 2 Or mBsupE = 4 Then
+            Rse = 0.04
+            RseEst = 0.04
+        Else
+            Rse = Rsi
+            RseEst = RsiEst
+        End If
+    End Sub
+
+    Private Shared Function RsFlusso(ori As Integer) As Double
+        Select Case ori
+            Case 0 : Return 0.1
+            Case -1 : Return 0.17
+            Case Else : Return 0.13
+        End Select
+    End Function
+
+    ''' <summary>Resistenza invernale o estiva di uno strato; lo strato debolmente ventilato conta con resDebVent.</summary>
+    Private Shared Function RStrato(m As ClsMateriale, bEst As Boolean) As Double
+        If m.cat = "INA" And m.Vent = 1 Then Return If(bEst, m.resDebVentEst, m.resDebVent)
+        If bEst And (m.cat = "INA" Or m.cat = "LZR") Then Return m.ResEst
+        Return m.Res
+    End Function
+
+    ''' <summary>
+    ''' Trasmittanza secondo UNI EN ISO 6946. Uno strato d'aria fortemente ventilato (Vent 2) esclude
+    ''' sé stesso come strato e gli strati più esterni: la sua resistenza (ClsMateriale, 1/(hc + ε hr0)
+    ''' dell'appendice A) prende il posto di Rse, cioè una resistenza superficiale d'aria ferma come Rsi.
+    ''' Per uno strato debolmente ventilato (Vent 1, area delle aperture Av fra 500 e 1500) la norma
+    ''' pesa le resistenze totali R = (1500 - Av)/1000 Ru + (Av - 500)/1000 Rv, con lo strato non
+    ''' ventilato (Ru) e fortemente ventilato (Rv); resDebVent è la resistenza equivalente dello
+    ''' strato che dà quel totale. Qui si calcolano anche le verifiche superficiali (CondSup).
+    ''' </summary>
+    Public Sub CalcU()
+        Dim Rprec, RprecEst As Double ' resistenze degli strati più esterni
+        Spess = 0
+        Chi = 0
+        Bvent = 0
+        For i As Integer = 1 To materiali.Count
+            Dim m As ClsMateriale = materiali(i - 1)
+            Spess += m.Spess
+            Chi += m.Chi
+            If m.cat = "INA" And m.Vent = 2 Then Bvent = i
+            If m.cat = "INA" And m.Vent = 1 Then
+                Dim v As ClsMateriale = m.Clone()
+                v.Vent = 2
+                Dim fv As Double = (m.areaVent - 500) / 1000
+                m.resDebVent = (1 - fv) * m.Res + fv * (v.Res - Rse - Rprec)
+                m.resDebVentEst = (1 - fv) * m.ResEst + fv * (v.ResEst - RseEst - RprecEst)
+                ' Il setter ricostruisce la matrice dello strato con resDebVent.
+                m.Vent = 1
+            End If
+            Rprec += RStrato(m, False)
+            RprecEst += RStrato(m, True)
+        Next
+        If materiali.Count = 0 Then
+            U = 0
+            Uest = 0
+        Else
+            Dim R As Double = Rsi
+            Dim REst As Double = RsiEst
+            If Bvent = 0 Then
+                R += Rse
+                REst += RseEst
+            End If
+            For i As Integer = Math.Max(Bvent, 1) To materiali.Count
+                R += RStrato(materiali(i - 1), False)
+                REst += RStrato(materiali(i - 1), True)
+            Next
+            U = 1 / R
+            Uest = 1 / REst
+        End If
+        CondSup.Calcola(BsupE)
+    End Sub
+
+    Public Sub CalcMassaSup()
+        MassaSup = materiali.Sum(Function(m) m.MassaSup)
+        MassaSupInt = materiali.Where(Function(m) m.cat <> "INT").Sum(Function(m) m.MassaSup)
+    End Sub
+
+    ''' <summary>
+    ''' Parametri dinamici (UNI EN ISO 13786), invernali e estivi, dopo CalcU. Con uno strato
+    ''' fortemente ventilato contano, come per U, solo gli strati da quello verso l'interno.
+    ''' </summary>
+    Public Sub CalcF()
+        Dim strati As Collection(Of ClsMateriale) = materiali
+        Dim rs As Double = Rse
+        Dim rsEst As Double = RseEst
+        If Bvent > 0 Then
+            strati = New Collection(Of ClsMateriale)(materiali.Skip(Bvent - 1).ToList)
+            rs = 0
+            rsEst = 0
+        End If
+        ParInerz.CalcF(strati, U, Rsi, rs, 0)
+        ParInerz.CalcF(strati, Uest, RsiEst, rsEst, 1)
+    End Sub
+
+    ''' <summary>Copia completa: strati, condizioni e risultati, ricalcolati sulla copia.</summary>
+    Public Function Clone() As ClsParetePan
+        Dim p As ClsParetePan = CType(MemberwiseClone(), ClsParetePan)
+        p.materiali = New Collection(Of ClsMateriale)(materiali.Select(Function(m) m.Clone()).ToList)
+        p.CondSup = CondSup.Clone()
+        p.ParInerz = New ClsParamInerz
+        p.bGrafMese = CType(bGrafMese.Clone(), Byte())
+        p.CalcU()
+        p.CalcF()
+        Return p
+    End Function
+
+    ' Salva, Apri e CreaTabella (archivio e file di progetto) li scrive l'issue 9.
+    Public Sub Apri(cnn As OleDbConnection, tabPareti As String, tabMat As String, campoID As String, ID As Integer, x As String)
+    End Sub
+    Public Sub Salva(cnn As OleDbConnection, tabPareti As String, tabMat As String, campoID As String, ID As Integer, x As String, flag As Integer)
+    End Sub
+    Public Sub CreaTabella(cnn As OleDbConnection, tabPareti As String, tabMat As String, campoID As String, x As String)
+    End Sub
+End Class
