@@ -239,6 +239,7 @@ Public Class FrmClima
             LblLeggeRif.Text = "Trasmittanze termiche di riferimento secondo regolamenti regionali"
             grdUrif.Columns(1).HeaderCell.Value = "Dal 1°gennaio 2017/2019"
         End If
+        LblZona_TextChanged(lblZona, EventArgs.Empty)
 
     End Sub
 
@@ -281,7 +282,7 @@ Public Class FrmClima
     Private Sub LblGG_TextChanged(sender As Object, e As EventArgs) Handles lblGG.TextChanged
 
         ' Label TextChanged fires only when the text really changes. The limit tables below
-        ' therefore refresh only when the climate zone changes.
+        ' therefore refresh when the climate zone changes, and on a new province (its region).
         lblZona.Text = prog.clima.Zc
 
     End Sub

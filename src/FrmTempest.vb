@@ -116,7 +116,7 @@ Public Class FrmTempest
         With grdTE
             For i = 1 To 24
                 .Rows(i - 1).Cells(0).Value = prog.clima.TempOraEst(i).ToString("0.00")
-                .Rows(i - 1).Cells(1).Value = (te.Birr * prog.clima.Irr(i, te.Orient)).ToString("0.0")
+                .Rows(i - 1).Cells(1).Value = (te.Birr * prog.clima.Irrg(i, te.Orient)).ToString("0.0")
                 .Rows(i - 1).Cells(2).Value = te.TsupEst(i).ToString("0.00")
                 .Rows(i - 1).Cells(3).Value = te.TsupInt(i).ToString("0.00")
             Next

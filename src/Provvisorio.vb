@@ -2,38 +2,6 @@
 ' davvero. Nessun comportamento; ogni issue toglie da qui i tipi che scrive.
 Imports System.Data.OleDb
 
-Public Class ClsClima
-    Public Alt As Double
-    Public Comune As String = ""
-    Public ConnCli As OleDbConnection
-    Public Drisc As Integer
-    Public GG As Double
-    Public IDcomune As Integer
-    Public Ims As Double
-    Public IndGG As Byte
-    Public IndNorma As Byte
-    Public Irr(12, 8) As Double
-    Public Irrg(24, 8) As Double
-    Public LatGr As Integer
-    Public LatMin As Integer
-    Public LongGr As Integer
-    Public LongMin As Integer
-    Public Press(12) As Double
-    Public Prov As String = ""
-    Public Regione As String = ""
-    Public risc(12) As Double
-    Public Sigla As String = ""
-    Public SiglaRif As String = ""
-    Public Te(12) As Double
-    Public TempOraEst(24) As Double
-    Public Tme As Double
-    Public TmeRisc As Double
-    Public Tprog As Double
-    Public Urel(12) As Double
-    Public Vvent(12) As Double
-    Public Zc As String = ""
-End Class
-
 Public Class ClsCondSup
     Public bDefault As Byte
     Public Btr As Double
@@ -167,18 +135,6 @@ Public Class ClsTempEst
     Public Sub New(parete As ClsParetePan)
     End Sub
 End Class
-
-Public Module ZenvozoRif
-    Public Urif(1, 2) As Double
-    Public Ulim(1, 2) As Double
-    Public Udetr(1, 2) As Double
-    Public Sub DefUrif(zc As String, flag As Integer)
-    End Sub
-    Public Sub DefUlim(zc As String, regione As String, flag As Integer)
-    End Sub
-    Public Sub DefUdetr(zc As String)
-    End Sub
-End Module
 
 Public Module modGraf
     Public Sub GraficoUrsa(pic As PictureBox, parete As ClsParetePan, m1 As Integer, m2 As Integer, m3 As Integer, m4 As Integer, flag As Integer, file As String, w As Integer, h As Integer, scala As Integer)

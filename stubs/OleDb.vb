@@ -89,9 +89,9 @@ Namespace Global.System.Data.OleDb
             End Set
         End Property
 
-        Public ReadOnly Property Parameters As SqliteParameterCollection
+        Public ReadOnly Property Parameters As OleDbParameterCollection
             Get
-                Return cmd.Parameters
+                Return New OleDbParameterCollection(cmd.Parameters)
             End Get
         End Property
 
@@ -109,6 +109,28 @@ Namespace Global.System.Data.OleDb
 
         Public Sub Dispose() Implements IDisposable.Dispose
             cmd.Dispose()
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' Parameters bound by position, as OLE DB binds them: the names are ignored. (Mono.Data.Sqlite
+    ''' keeps one parameter per name and binds "?" only to parameters without a name.)
+    ''' </summary>
+    Public Class OleDbParameterCollection
+        Private ReadOnly lista As SqliteParameterCollection
+
+        Friend Sub New(parametri As SqliteParameterCollection)
+            lista = parametri
+        End Sub
+
+        Public Function AddWithValue(name As String, value As Object) As SqliteParameter
+            Dim p As New SqliteParameter With {.Value = value}
+            lista.Add(p)
+            Return p
+        End Function
+
+        Public Sub Clear()
+            lista.Clear()
         End Sub
     End Class
 
