@@ -34,48 +34,6 @@ Public Class ClsClima
     Public Zc As String = ""
 End Class
 
-Public Class ClsCondSup
-    Public bDefault As Byte
-    Public Btr As Double
-    Public controTerra As New ClsControTerra
-    Public FattTemp100(12) As Double
-    Public FattTemp80(12) As Double
-    Public FrsiMax100 As Double
-    Public FrsiMax80 As Double
-    Public G As Double
-    Public IndClass As Byte
-    Public IndMese100 As Integer
-    Public IndMese80 As Integer
-    Public Nconst As Byte
-    Public Pe(12) As Double
-    Public PhiI As Double
-    Public Pi(12) As Double
-    Public ResMin100 As Double
-    Public ResMin80 As Double
-    Public RicAria As Double
-    Public RicAria0 As Double
-    Public RicAria1 As Double
-    Public Te(12) As Double
-    Public Ti(12) As Double
-    Public Tint As Double
-    Public TipoAmbNrisc As Byte
-    Public TipoCalcSup As Byte
-    Public TsupMin100(12) As Double
-    Public TsupMin80(12) As Double
-    Public URe(12) As Double
-    Public URi(12) As Double
-    Public Vol As Double
-    Public Sub New(clima As ClsClima)
-    End Sub
-    Public Sub Salva(cnn As OleDbConnection, IDpar As Integer)
-    End Sub
-    Public Sub Calcola(Optional bSupE As Integer = 4)
-    End Sub
-    Public Function Clone() As ClsCondSup
-        Return Nothing
-    End Function
-End Class
-
 Public Class ClsControTerra
     Public Spess As Double
     Public Umuro As Double
@@ -201,10 +159,6 @@ Public Class FrmApriPar
 End Class
 
 Public Class FrmArchMat
-    Inherits Form
-End Class
-
-Public Class FrmClimaInt
     Inherits Form
 End Class
 

@@ -1,3 +1,4 @@
 -- Modello di progetto (.ursa).
 CREATE TABLE prog (descr TEXT, IDprov INTEGER DEFAULT 0, IDcom INTEGER DEFAULT 0, alt DOUBLE DEFAULT 0, tipoCondInt TINYINT DEFAULT 1, indClass TINYINT DEFAULT 0, Tint DOUBLE DEFAULT 20, PhiI DOUBLE DEFAULT 65, prodVap DOUBLE DEFAULT 0.25, ricAria DOUBLE DEFAULT 0.3, vol DOUBLE DEFAULT 0, sigla VARCHAR(2), siglaRif VARCHAR(2), indNorma TINYINT DEFAULT 1, indGG TINYINT DEFAULT 0, tipoProg TINYINT DEFAULT 1);
 CREATE TABLE anagr (ID INTEGER DEFAULT 0, committente TEXT, indirizzo TEXT, telefono TEXT, email TEXT, esecutore TEXT, commento TEXT);
+CREATE TABLE condInt (IDpar INTEGER, bDefault TINYINT, tipoCondInt TINYINT, indClass TINYINT, Tint DOUBLE, PhiI DOUBLE, prodVap DOUBLE, vol DOUBLE, nCost TINYINT, ricAria DOUBLE, ricAria0 DOUBLE, ricAria1 DOUBLE, tipoAmbNrisc TINYINT, btr DOUBLE);
