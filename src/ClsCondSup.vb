@@ -137,7 +137,8 @@ Public Class ClsCondSup
             ' Temperature superficiali minime: umidità relativa superficiale 100 % (condensa) e 80 % (muffa)
             TsupMin100(m) = InvPressSat(Pi(m))
             TsupMin80(m) = InvPressSat(Pi(m) / 0.8)
-            If Ti(m) > Te(m) Then
+            ' Fattori richiesti nei soli mesi di riscaldamento, fra i quali si cerca il mese critico.
+            If clima.risc(m) > 0 AndAlso Ti(m) > Te(m) Then
                 FattTemp100(m) = (TsupMin100(m) - Te(m)) / (Ti(m) - Te(m))
                 FattTemp80(m) = (TsupMin80(m) - Te(m)) / (Ti(m) - Te(m))
             Else
@@ -151,7 +152,7 @@ Public Class ClsCondSup
     End Sub
 
     ''' <summary>
-    ''' Il mese critico è il mese di riscaldamento con il fattore richiesto più alto, se positivo.
+    ''' Il mese critico è quello con il fattore richiesto più alto, se positivo.
     ''' Da fRsi = 1 - Rsi / R la resistenza minima è Rsi / (1 - fRsi): negativa se fRsi supera 1.
     ''' </summary>
     Private Sub MeseCritico(f() As Double, ByRef indMese As Integer, ByRef fMax As Double, ByRef resMin As Double)
@@ -159,7 +160,7 @@ Public Class ClsCondSup
         fMax = 0
         resMin = 0
         For m As Integer = 1 To 12
-            If clima.risc(m) > 0 AndAlso f(m) > fMax Then
+            If f(m) > fMax Then
                 indMese = m
                 fMax = f(m)
             End If

@@ -124,7 +124,7 @@ Partial Class FrmClimaInt
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(144, 13)
         Me.Label1.TabIndex = 4
-        Me.Label1.Text = "Temperatura interna [°C]"
+        Me.Label1.Text = "Temp. interna [°C]"
         '
         'txtTint
         '
@@ -300,7 +300,7 @@ Partial Class FrmClimaInt
         'cboAmbNrisc
         '
         Me.cboAmbNrisc.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cboAmbNrisc.DropDownWidth = 420
+        Me.cboAmbNrisc.DropDownWidth = 460
         Me.cboAmbNrisc.FormattingEnabled = True
         Me.cboAmbNrisc.Location = New System.Drawing.Point(8, 20)
         Me.cboAmbNrisc.Name = "cboAmbNrisc"
@@ -328,15 +328,22 @@ Partial Class FrmClimaInt
         'grdCond
         '
         DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        DataGridViewCellStyle2.BackColor = System.Drawing.SystemColors.Window
+        DataGridViewCellStyle2.ForeColor = System.Drawing.SystemColors.ControlText
+        DataGridViewCellStyle2.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.grdCond.AllowUserToAddRows = False
         Me.grdCond.AllowUserToDeleteRows = False
         Me.grdCond.AllowUserToResizeRows = False
         Me.grdCond.BackgroundColor = System.Drawing.Color.LightGray
         Me.grdCond.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.grdCond.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
-        Me.grdCond.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.grdCond.ColumnHeadersHeight = 58
+        Me.grdCond.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.grdCond.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column2, Me.Column3, Me.Column4, Me.Column5, Me.Column6, Me.Column7, Me.Column8, Me.Column9, Me.Column10})
         Me.grdCond.DefaultCellStyle = DataGridViewCellStyle2
         Me.grdCond.Location = New System.Drawing.Point(276, 12)
@@ -367,7 +374,7 @@ Partial Class FrmClimaInt
         '
         'Column1
         '
-        Me.Column1.HeaderText = "Temperatura esterna [°C]"
+        Me.Column1.HeaderText = "Temp. esterna [°C]"
         Me.Column1.Name = "Column1"
         Me.Column1.ReadOnly = True
         Me.Column1.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
@@ -391,7 +398,7 @@ Partial Class FrmClimaInt
         '
         'Column4
         '
-        Me.Column4.HeaderText = "Temperatura interna [°C]"
+        Me.Column4.HeaderText = "Temp. interna [°C]"
         Me.Column4.Name = "Column4"
         Me.Column4.ReadOnly = True
         Me.Column4.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable

@@ -114,6 +114,11 @@ Public Class FrmClimaInt
                     .Cells(7).Value = prog.condInt.FattTemp100(m).ToString("0.000")
                     .Cells(8).Value = prog.condInt.TsupMin80(m).ToString("0.0")
                     .Cells(9).Value = prog.condInt.FattTemp80(m).ToString("0.000")
+                    ' Senza riscaldamento nel mese non si richiede alcun fattore.
+                    If prog.clima.risc(m) = 0 Then
+                        .Cells(7).Value = "-"
+                        .Cells(9).Value = "-"
+                    End If
                     ' Il mese critico di ciascuna verifica è evidenziato, come nella relazione.
                     For j As Integer = 6 To 9
                         .Cells(j).Style.BackColor = If(m = If(j < 8, prog.condInt.IndMese100, prog.condInt.IndMese80), Color.LightYellow, Color.Empty)
