@@ -124,7 +124,7 @@ Partial Class FrmClimaInt
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(144, 13)
         Me.Label1.TabIndex = 4
-        Me.Label1.Text = "Temp. interna [°C]"
+        Me.Label1.Text = "Temperatura interna [°C]"
         '
         'txtTint
         '
