@@ -71,8 +71,10 @@ Public Class FrmAsciug
             Next i
         End With
     End Sub
-    Sub GrafCond()
+    Sub GrafCond(Optional VAPrel As ClsGlaser = Nothing)
         '---funzione che disegna il grafico delle condense accumulate e del tempo di asciugatura------
+        ' La relazione passa il proprio ClsGlaser; la finestra disegna il suo.
+        Dim VAP As ClsGlaser = If(VAPrel, Me.VAP)
         Dim bmp As Bitmap = New Bitmap(picCond.ClientSize.Width, picCond.ClientSize.Height)
         Dim g As Graphics = Graphics.FromImage(bmp)
         Dim Brush1 As Brush = New SolidBrush(BackColor)

@@ -439,9 +439,9 @@ Public Class FrmRtfRep
                 If VAP.NrMesi = 0 Then
                     nanni = 10
                 Else
-                    ' CInt rounds halves to even. With 40 months this gives 3, so the rows for
-                    ' years 2 and 3 read GC(24) and GC(36), the last month of each year.
-                    nanni = CInt(VAP.NrMesi / 12)
+                    ' Whole years, as on the screen (modPan.ScriviCond): with 40 months the rows
+                    ' for years 2 and 3 read GC(24) and GC(36), the last month of each year.
+                    nanni = VAP.NrMesi \ 12
                 End If
                 For m = 2 To nanni
                     write = tab.AddRow
@@ -461,14 +461,14 @@ Public Class FrmRtfRep
                                     cella.Shading.Color = Colors.LightCyan
                                 End If
                             End If
-                            cella.AddParagraph(VAP.interfacce(i1).GC(m * 12).ToString("0.000"))
+                            cella.AddParagraph((1000 * VAP.interfacce(i1).GC(m * 12)).ToString("0.0"))
                             cella = write.Cells(2 * cont)
                             If VAP.interfacce.Item(i1).Ma(m * 12) > 0.5 Then
                                 cella.Shading.Color = Colors.Red
                             ElseIf VAP.interfacce.Item(i1).Ma(m * 12) > 0 Then
                                 cella.Shading.Color = Colors.LightYellow
                             End If
-                            cella.AddParagraph(VAP.interfacce.Item(i1).Ma(m * 12).ToString("0.000"))
+                            cella.AddParagraph((1000 * VAP.interfacce.Item(i1).Ma(m * 12)).ToString("0.0"))
                         End If
                     Next
                 Next
@@ -528,7 +528,11 @@ Public Class FrmRtfRep
             ' JPEG file for the document.
             GraficoUrsa(picInterf, VAP.Parete, 10, 10, 10, 20, 1, "", 0, 0, 1)
             GrafInterf(picInterf, VAP, 10, 10, 10, 20)
-            picInterf.Image.Save(percorsotemp & "\interfacce" & ind & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            ' Written through a FileStream: Image.Save hands the path to GDI+, which does not map
+            ' "\" under Mono.
+            Using fs As New FileStream(percorsotemp & "\interfacce" & ind & ".jpg", FileMode.Create)
+                picInterf.Image.Save(fs, System.Drawing.Imaging.ImageFormat.Jpeg)
+            End Using
 
             sam = sezione.AddParagraph
             sam.Format.Alignment = ParagraphAlignment.Center
@@ -596,15 +600,19 @@ Public Class FrmRtfRep
             GraficoUrsa(picInterf, VAP.Parete, 10, 10, 10, 20, 0, "", 0, 0, 1)
             GrafInterf(picInterf, VAP, 10, 10, 10, 20)
             GrafBagnato(picInterf, VAP.Parete, VAP.Parete.indBagnato, 10, 10, 10, 20)
-            picInterf.Image.Save(percorsotemp & "\interfAsciug.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            Using fs As New FileStream(percorsotemp & "\interfAsciug.jpg", FileMode.Create)
+                picInterf.Image.Save(fs, System.Drawing.Imaging.ImageFormat.Jpeg)
+            End Using
 
             sezione.AddImage(percorsotemp & "\interfAsciug.jpg")
             sezione.AddParagraph()
 
-            ' GrafCond must run before picCond.Image is saved.
-            FrmAsciug.GrafCond()
+            ' GrafCond draws this report's VAP and must run before picCond.Image is saved.
+            FrmAsciug.GrafCond(VAP)
             ScriviTabCond(sezione, VAP, 1)
-            FrmAsciug.picCond.Image.Save(percorsotemp & "\asciug.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            Using fs As New FileStream(percorsotemp & "\asciug.jpg", FileMode.Create)
+                FrmAsciug.picCond.Image.Save(fs, System.Drawing.Imaging.ImageFormat.Jpeg)
+            End Using
             sam = sezione.AddParagraph()
             sam.Format.Alignment = ParagraphAlignment.Center
             sam.AddImage(percorsotemp & "\asciug.jpg")
@@ -1741,7 +1749,8 @@ Public Class FrmRtfRep
 
         Dim imm As Image
         Try
-            imm = Image.FromFile(foto)
+            ' Read, and below written, through a stream: GDI+ does not map "\" paths under Mono.
+            imm = Image.FromStream(New MemoryStream(File.ReadAllBytes(foto)))
         Catch ex As Exception
             ' A missing or unreadable file yields Nothing instead of a path.
             Return Nothing
@@ -1773,7 +1782,9 @@ Public Class FrmRtfRep
 
         Grafica.DrawImage(imm, 0, 0, wpix, Hpix)
 
-        BitMapImage.Save(foto2, Imaging.ImageFormat.Png)
+        Using fs As New FileStream(foto2, FileMode.Create)
+            BitMapImage.Save(fs, Imaging.ImageFormat.Png)
+        End Using
 
         Return foto2
 
@@ -1835,6 +1846,11 @@ Public Class FrmRtfRep
         End If
 
         For Each sezione As Section In doc.Sections
+            ' Imposta margini. MigraDoc 6 forbids changing DefaultPageSetup, so they go on each
+            ' section.
+            sezione.PageSetup.LeftMargin = "2cm"
+            sezione.PageSetup.TopMargin = "4cm"
+            sezione.PageSetup.BottomMargin = "4cm"
             sezione.PageSetup.OddAndEvenPagesHeaderFooter = True
             sezione.Footers.Primary.Format.Alignment = ParagraphAlignment.Center
             sezione.Footers.Primary.Add(tabPie.Clone)
@@ -1843,14 +1859,10 @@ Public Class FrmRtfRep
         Next
     End Sub
     ''' <summary>
-    ''' Margins and styles shared by the preview and both exports. Normal text uses URSARelBlu.
+    ''' Styles shared by the preview and both exports; DefinisciPieDiPagina sets the margins. Normal
+    ''' text uses URSARelBlu.
     ''' </summary>
     Private Sub DefinisciStili(ByVal doc As Document)
-        ' Imposta margini
-        doc.DefaultPageSetup.LeftMargin = "2cm"
-        doc.DefaultPageSetup.TopMargin = "4cm"
-        doc.DefaultPageSetup.BottomMargin = "4cm"
-
         Dim style As Style = doc.Styles("Normal")
         style.Font.Name = "Verdana"
         style.Font.Size = 9
@@ -1918,8 +1930,8 @@ Public Class FrmRtfRep
 
         Dim nome As String = SFD.FileName
         If nome <> "" Then
-            ' False selects non-Unicode text encoding for the PDF.
-            Dim pdf As New PdfDocumentRenderer(False)
+            ' PDFsharp 6 always writes Unicode text: the old False (non-Unicode) now throws.
+            Dim pdf As New PdfDocumentRenderer()
             ' The PDF is rendered from a copy of the previewed document, so it uses the bRtf = 0
             ' logo sizes.
             pdf.Document = view.Document.Clone

@@ -68,11 +68,6 @@ Public Class FrmPress
     Public IDpar As Integer
 End Class
 
-Public Class FrmSelRel
-    Inherits Form
-    Public IDpar As Integer
-End Class
-
 Public Class frmSalvaProgToArch
     Inherits Form
     Public lblSalva As New Label

@@ -115,6 +115,8 @@ Namespace Global.MigraDoc.Rendering.Forms
             Dim w As Integer = Math.Max(1, pnl.ClientSize.Width - 20)
             Dim h As Integer = Math.Max(1, pnl.ClientSize.Height - 20)
             If modoZoom = Zoom.BestFit Then
+                ' The page is taller than the panel: leave room for the vertical scroll bar.
+                w = Math.Max(1, pnl.Width - 20 - System.Windows.Forms.SystemInformation.VerticalScrollBarWidth)
                 h = CInt(w * pic.Image.Height / pic.Image.Width)
             Else
                 w = CInt(Math.Min(w, h * pic.Image.Width / pic.Image.Height))
