@@ -152,6 +152,9 @@ Public Class ClsParetePan
             Uest = 1 / REst
         End If
         CondSup.Calcola(BsupE)
+        ' Rischio di muffa con la regola della relazione: non verificata se la resistenza minima
+        ' supera quella della struttura, 1/U, o è negativa (fattore richiesto oltre 1).
+        BmuffaSup = If(CondSup.ResMin80 > 1 / U Or CondSup.ResMin80 < 0, 1, 0)
     End Sub
 
     Public Sub CalcMassaSup()

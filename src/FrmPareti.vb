@@ -57,6 +57,8 @@ Public Class FrmPareti
             .Add(prog.pareti.Count)
             For i = 0 To prog.pareti.Count - 1
                 Dim par As ClsParetePan = prog.pareti.Item(i)
+                ' Le condizioni interne possono essere cambiate: CalcU ricalcola gli esiti delle verifiche.
+                par.CalcU()
                 With .Item(i)
                     .HeaderCell.Value = (i + 1).ToString
                     ' Orient 0 is a roof only when BsupE = 4; Orient 0, -1 and -2 are floors;

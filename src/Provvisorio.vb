@@ -58,11 +58,6 @@ Public Class FrmArchMat
     Inherits Form
 End Class
 
-Public Class FrmFattTemp
-    Inherits Form
-    Public IDpar As Integer
-End Class
-
 Public Class FrmPress
     Inherits Form
     Public IDpar As Integer
