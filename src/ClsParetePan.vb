@@ -152,6 +152,8 @@ Public Class ClsParetePan
             Uest = 1 / REst
         End If
         CondSup.Calcola(BsupE)
+        ' Condensa interstiziale (bCond), che l'elenco delle strutture mostra.
+        Dim vap As New ClsGlaser(Me) : vap.CalcCond()
     End Sub
 
     Public Sub CalcMassaSup()

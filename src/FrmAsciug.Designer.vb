@@ -110,11 +110,10 @@ Partial Class FrmAsciug
         '
         'lblTempo
         '
-        Me.lblTempo.AutoSize = True
         Me.lblTempo.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblTempo.Location = New System.Drawing.Point(15, 457)
         Me.lblTempo.Name = "lblTempo"
-        Me.lblTempo.Size = New System.Drawing.Size(117, 15)
+        Me.lblTempo.Size = New System.Drawing.Size(300, 20)
         Me.lblTempo.TabIndex = 37
         Me.lblTempo.Text = "Tempo di asciugatura: "
         '

@@ -236,6 +236,7 @@ Public Class FrmAsciug
     Private Sub CmdIndietro_Click(sender As Object, e As EventArgs) Handles cmdIndietro.Click
         ' The form is hidden, not closed, so this instance is kept for reuse.
         Me.Hide()
+        FrmPress.IDpar = IDpar
         FrmPress.Show()
     End Sub
 End Class

@@ -45,8 +45,149 @@ Module modGraf
             g.DrawString("est.", f, Brushes.Black, m1, h - m4)
             g.DrawString("int.", f, Brushes.Black, CSng(w - m3 - g.MeasureString("int.", f).Width), h - m4)
         End Using
+        Consegna(bmp, pic, file)
+    End Sub
+
+    ''' <summary>
+    ''' Sulla sezione appena disegnata da GraficoUrsa (stessi margini, scala 1) segna le interfacce
+    ''' interne con il loro numero in VAP.interfacce: rosse e spesse quelle con condensa.
+    ''' </summary>
+    Public Sub GrafInterf(pic As PictureBox, VAP As ClsGlaser, m1 As Integer, m2 As Integer, m3 As Integer, m4 As Integer)
+        Dim xs() As Double = Bordi(VAP.Parete, pic.Image.Width, m1, m3)
+        Dim h As Integer = pic.Image.Height
+        Using g As Graphics = Graphics.FromImage(pic.Image), f As New Font("Arial", 7), rossa As New Pen(Color.Red, 3)
+            For k As Integer = 1 To VAP.interfacce.Count - 2
+                Dim e As ClsInterfaccia = VAP.interfacce(k)
+                Dim x As Single = Posizione(xs, e.Pos)
+                g.DrawLine(If(e.bCond, rossa, Pens.Black), x, m2, x, h - m4)
+                g.DrawString(k.ToString, f, If(e.bCond, Brushes.Red, Brushes.Black), x - g.MeasureString(k.ToString, f).Width / 2, h - m4)
+            Next
+        End Using
+        pic.Invalidate()
+    End Sub
+
+    ''' <summary>Vela di azzurro lo strato bagnato (da 1) sulla sezione di GraficoUrsa (scala 1).</summary>
+    Public Sub GrafBagnato(pic As PictureBox, parete As ClsParetePan, indBagnato As Integer, m1 As Integer, m2 As Integer, m3 As Integer, m4 As Integer)
+        Dim xs() As Double = Bordi(parete, pic.Image.Width, m1, m3)
+        Using g As Graphics = Graphics.FromImage(pic.Image), b As New SolidBrush(Color.FromArgb(110, Color.DodgerBlue))
+            g.FillRectangle(b, CSng(xs(indBagnato - 1)), m2, CSng(xs(indBagnato) - xs(indBagnato - 1)), pic.Image.Height - m2 - m4)
+        End Using
+        pic.Invalidate()
+    End Sub
+
+    ''' <summary>
+    ''' Diagramma di Glaser del mese di calendario mese (dopo CalcCond): pressione di saturazione
+    ''' (rossa) e di vapore (blu) alle interfacce, sugli strati disposti come in GraficoUrsa con
+    ''' scala 1; un punto dove si forma o evapora condensa.
+    ''' </summary>
+    Public Sub GrafGlaser(mese As Integer, pic As PictureBox, VAP As ClsGlaser, file As String, w As Integer, h As Integer)
+        If pic IsNot Nothing Then
+            w = pic.ClientSize.Width
+            h = pic.ClientSize.Height
+        End If
+        Dim m As Integer = (mese + 2) Mod 12 + 1
+        Const m1 As Integer = 45, m2 As Integer = 16, m3 As Integer = 15, m4 As Integer = 32
+        Dim xs() As Double = Bordi(VAP.Parete, w, m1, m3)
+        Dim yMax As Double = 500 * Math.Ceiling(VAP.interfacce.Max(Function(e) Math.Max(e.P(m), e.Ps(m))) / 500)
+        Dim Y = Function(v As Double) CSng(h - m4 - (h - m2 - m4) * v / yMax)
+        Dim bmp As New Bitmap(w, h)
+        Using g As Graphics = Graphics.FromImage(bmp), f As New Font("Arial", 7), pr As New Pen(Color.Red, 2), pb As New Pen(Color.Blue, 2)
+            g.Clear(Color.White)
+            For j As Integer = 1 To VAP.Parete.materiali.Count
+                Using b As New SolidBrush(Color.FromArgb(70, ColoreUrsa(VAP.Parete.materiali(j - 1).cat)))
+                    g.FillRectangle(b, CSng(xs(j - 1)), m2, CSng(xs(j) - xs(j - 1)), h - m2 - m4)
+                End Using
+                g.DrawString(j.ToString, f, Brushes.Black, CSng((xs(j - 1) + xs(j)) / 2 - 3), 2)
+            Next
+            For v As Double = 0 To yMax Step If(yMax > 3000, 1000, 500)
+                g.DrawLine(Pens.LightGray, m1, Y(v), w - m3, Y(v))
+                g.DrawString(v.ToString("0"), f, Brushes.Black, m1 - 4 - g.MeasureString(v.ToString("0"), f).Width, Y(v) - 6)
+            Next
+            g.DrawString("Pa", f, Brushes.Black, 4, 2)
+            Dim ptS, ptP As New List(Of PointF)
+            For k As Integer = 0 To VAP.interfacce.Count - 1
+                Dim e As ClsInterfaccia = VAP.interfacce(k)
+                Dim x As Single = Posizione(xs, e.Pos)
+                g.DrawLine(Pens.Gray, x, m2, x, h - m4)
+                ptS.Add(New PointF(x, Y(e.Ps(m))))
+                ptP.Add(New PointF(x, Y(e.P(m))))
+                If e.Gc(m) <> 0 Then g.FillEllipse(Brushes.Blue, x - 4, Y(e.P(m)) - 4, 8, 8)
+                If k > 0 And k < VAP.interfacce.Count - 1 Then g.DrawString(k.ToString, f, Brushes.Gray, x - 3, h - m4)
+            Next
+            g.DrawLines(pr, ptS.ToArray)
+            g.DrawLines(pb, ptP.ToArray)
+            g.DrawString("pressione di saturazione", f, Brushes.Red, m1, h - 14)
+            g.DrawString("pressione di vapore", f, Brushes.Blue, m1 + 150, h - 14)
+            g.DrawString("est.", f, Brushes.Black, m1, h - m4)
+            g.DrawString("int.", f, Brushes.Black, w - m3 - 15, h - m4)
+        End Using
+        Consegna(bmp, pic, file)
+    End Sub
+
+    ''' <summary>
+    ''' Condensa accumulata [g/m²] da inizio ottobre a fine settembre (Ma(0..12)) sulle interfacce con
+    ''' condensa, con il limite MaLim quando il grafico lo raggiunge.
+    ''' </summary>
+    Public Sub GraficoCond(pic As PictureBox, VAP As ClsGlaser, file As String, w As Integer, h As Integer)
+        If pic IsNot Nothing Then
+            w = pic.ClientSize.Width
+            h = pic.ClientSize.Height
+        End If
+        Const m1 As Integer = 45, m2 As Integer = 16, m3 As Integer = 90, m4 As Integer = 20
+        Dim yMax As Double = 100 * Math.Ceiling(Math.Max(1000 * VAP.MaMax, 1) / 100)
+        Dim Y = Function(v As Double) CSng(h - m4 - (h - m2 - m4) * v / yMax)
+        Dim dx As Single = CSng((w - m1 - m3) / 12)
+        Dim colori() As Color = {Color.Blue, Color.Green, Color.Magenta, Color.DarkOrange, Color.Black}
+        Dim bmp As New Bitmap(w, h)
+        Using g As Graphics = Graphics.FromImage(bmp), f As New Font("Arial", 7), limite As New Pen(Color.Red, 2)
+            g.Clear(Color.White)
+            For i As Integer = 0 To 5
+                g.DrawLine(Pens.LightGray, m1, Y(i * yMax / 5), m1 + 12 * dx, Y(i * yMax / 5))
+                g.DrawString((i * yMax / 5).ToString("0"), f, Brushes.Black, 4, Y(i * yMax / 5) - 6)
+            Next
+            For m As Integer = 1 To 12
+                g.DrawLine(Pens.LightGray, m1 + m * dx, m2, m1 + m * dx, h - m4)
+                g.DrawString(Mese(ClsGlaser.MeseCal(m)).Substring(0, 3), f, Brushes.Black, m1 + (m - 0.5F) * dx - 8, h - m4 + 2)
+            Next
+            g.DrawString("g/m²", f, Brushes.Black, 4, 2)
+            If 1000 * MaLim <= yMax Then g.DrawLine(limite, m1, Y(1000 * MaLim), m1 + 12 * dx, Y(1000 * MaLim))
+            Dim nc As Integer = 0
+            For k As Integer = 0 To VAP.interfacce.Count - 1
+                Dim e As ClsInterfaccia = VAP.interfacce(k)
+                If Not e.bCond Then Continue For
+                Using pen As New Pen(colori(nc Mod colori.Length), 2)
+                    g.DrawLines(pen, Enumerable.Range(0, 13).Select(Function(i) New PointF(m1 + i * dx, Y(1000 * e.Ma(i)))).ToArray)
+                    g.DrawLine(pen, w - m3 + 8, m2 + 6 + 14 * nc, w - m3 + 25, m2 + 6 + 14 * nc)
+                    g.DrawString("Interfaccia " & k, f, Brushes.Black, w - m3 + 28, m2 + 14 * nc)
+                End Using
+                nc += 1
+            Next
+        End Using
+        Consegna(bmp, pic, file)
+    End Sub
+
+    ' Ascisse dei bordi degli strati come in GraficoUrsa con scala 1.
+    Private Function Bordi(parete As ClsParetePan, w As Integer, m1 As Integer, m3 As Integer) As Double()
+        Dim n As Integer = parete.materiali.Count
+        Dim D As Double = parete.materiali.Sum(Function(m) m.Spess)
+        Dim xs(n) As Double
+        xs(0) = m1
+        For j As Integer = 1 To n
+            xs(j) = xs(j - 1) + (w - m1 - m3) * (If(D > 0, parete.materiali(j - 1).Spess / D, 0) + 1 / n) / 2
+        Next
+        Return xs
+    End Function
+
+    ' Ascissa di un'interfaccia dalla sua posizione contata in strati (ClsInterfaccia.Pos).
+    Private Function Posizione(xs() As Double, pos As Double) As Single
+        Dim j As Integer = Math.Min(Int(pos), xs.Length - 2)
+        Return CSng(xs(j) + (pos - j) * (xs(j + 1) - xs(j)))
+    End Function
+
+    ' Il disegno finito va nella PictureBox o, senza, in un file JPEG attraverso un FileStream, che
+    ' come File accetta i percorsi con "\" (MONO_IOMAP).
+    Private Sub Consegna(bmp As Bitmap, pic As PictureBox, file As String)
         If pic Is Nothing Then
-            ' Attraverso un FileStream, che come File accetta i percorsi con "\" (MONO_IOMAP).
             Using fs As New IO.FileStream(file, IO.FileMode.Create)
                 bmp.Save(fs, ImageFormat.Jpeg)
             End Using

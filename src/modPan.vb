@@ -47,9 +47,9 @@ Module modPan
                     .Rows(10 + i).HeaderCell.Value = "settembre " & i.ToString
                 Next
                 If nm > 0 Then
-                    ' Maps leftover month nm to a Mese index. For example, nm = 1 gives 11, nm = 2
-                    ' gives 12 and nm = 3 gives 1.
-                    i = IIf(nm < 3, nm + 10, nm - 2)
+                    ' Maps leftover month nm to a Mese index: month 1 is October, so nm = 1 gives
+                    ' 10, nm = 3 gives 12 and nm = 4 gives 1.
+                    i = IIf(nm < 4, nm + 9, nm - 3)
                     .Rows.Add()
                     .Rows(.Rows.Count - 1).HeaderCell.Value = ZenvozoUtil.Mese(i) & " " & (jm + 1).ToString
                 End If
