@@ -24,18 +24,6 @@ Public Class ClsGlaser
     End Sub
 End Class
 
-Public Class ClsTempEst
-    Public Alpha As Double
-    Public Birr As Byte
-    Public Fa As Double
-    Public Orient As Integer
-    Public Phi As Double
-    Public TsupEst(24) As Double
-    Public TsupInt(24) As Double
-    Public Sub New(parete As ClsParetePan)
-    End Sub
-End Class
-
 Public Module modGrafProvvisorio
     Public Sub GrafInterf(pic As PictureBox, VAP As ClsGlaser, m1 As Integer, m2 As Integer, m3 As Integer, m4 As Integer)
     End Sub
@@ -44,8 +32,6 @@ Public Module modGrafProvvisorio
     Public Sub GrafGlaser(mese As Integer, pic As PictureBox, VAP As ClsGlaser, file As String, w As Integer, h As Integer)
     End Sub
     Public Sub GraficoCond(pic As PictureBox, VAP As ClsGlaser, file As String, w As Integer, h As Integer)
-    End Sub
-    Public Sub GraficoTE(pic As PictureBox, te As ClsTempEst, file As String, w As Integer, h As Integer)
     End Sub
 End Module
 
