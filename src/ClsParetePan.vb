@@ -155,6 +155,8 @@ Public Class ClsParetePan
         ' Rischio di muffa con la regola della relazione: non verificata se la resistenza minima
         ' supera quella della struttura, 1/U, o è negativa (fattore richiesto oltre 1).
         BmuffaSup = If(CondSup.ResMin80 > 1 / U Or CondSup.ResMin80 < 0, 1, 0)
+        ' Condensa interstiziale (bCond), che l'elenco delle strutture mostra.
+        Dim vap As New ClsGlaser(Me) : vap.CalcCond()
     End Sub
 
     Public Sub CalcMassaSup()
