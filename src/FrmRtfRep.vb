@@ -1940,8 +1940,13 @@ Public Class FrmRtfRep
 
             pdf.PdfDocument.Save(nome)
 
-            ' Opens the saved file with the program the system associates with .pdf.
-            System.Diagnostics.Process.Start(nome)
+            ' Opens the saved file with the program the system associates with .pdf. Mono hands no
+            ' document to the desktop (Win32Exception): there xdg-open does it.
+            Try
+                System.Diagnostics.Process.Start(nome)
+            Catch ex As System.ComponentModel.Win32Exception
+                System.Diagnostics.Process.Start("xdg-open", """" & nome & """")
+            End Try
         End If
     End Sub
     Private Sub BtnFirst_Click(sender As Object, e As EventArgs) Handles btnFirst.Click
