@@ -188,11 +188,135 @@ Public Class ClsParetePan
         Return p
     End Function
 
-    ' Salva, Apri e CreaTabella (archivio e file di progetto) li scrive l'issue 9.
-    Public Sub Apri(cnn As OleDbConnection, tabPareti As String, tabMat As String, campoID As String, ID As Integer, x As String)
-    End Sub
+    ''' <summary>
+    ''' Colonne (con il tipo) delle due tabelle, dopo la chiave campoID: in tabPareti i dati della
+    ''' struttura e del contatto con il terreno (CondSup.controTerra); in tabMat uno strato per riga,
+    ''' nr = posizione da 0 (esterno), C in J/kgK, la curva sd (Mu = -1) come "ur sd;ur sd;...".
+    ''' </summary>
+    Private Const ColPareti As String = "descr TEXT, orient INTEGER, bSupE TINYINT, bSupI TINYINT, Rsi DOUBLE, Rse DOUBLE, indBagnato INTEGER, area DOUBLE, perim DOUBLE, spessT DOUBLE, lambdaT DOUBLE, prof DOUBLE, hVesp DOUBLE, Uw DOUBLE, areaAp DOUBLE, vVento DOUBLE, fw DOUBLE, Umuro DOUBLE, Upav DOUBLE, UpavSosp DOUBLE"
+    Private Const ColMat As String = "nr INTEGER, cat VARCHAR(3), ID INTEGER, descr TEXT, descrMulti TEXT, bUte TINYINT, spess DOUBLE, rho DOUBLE, lambda DOUBLE, C DOUBLE, mu DOUBLE, orient INTEGER, epsEst DOUBLE, epsInt DOUBLE, vent TINYINT, areaVent DOUBLE, sdvar TEXT"
+
+    ''' <summary>INSERT di campoID e delle colonne col, con un parametro posizionale ciascuna.</summary>
+    Private Shared Function Inserisci(tab As String, campoID As String, col As String) As String
+        Dim nomi() As String = col.Split(","c).Select(Function(c) c.Trim.Split(" "c)(0)).ToArray
+        Return "INSERT INTO " & tab & " (" & campoID & ", " & String.Join(", ", nomi) & ") VALUES (?" & String.Concat(Enumerable.Repeat(", ?", nomi.Length)) & ")"
+    End Function
+
+    ''' <summary>
+    ''' Scrive la struttura con la chiave ID, al posto di quella salvata prima con la stessa chiave, e
+    ''' i suoi strati; nel file di progetto, che ha la tabella condInt, anche la sua riga di CondSup.
+    ''' x e flag non servono.
+    ''' </summary>
     Public Sub Salva(cnn As OleDbConnection, tabPareti As String, tabMat As String, campoID As String, ID As Integer, x As String, flag As Integer)
+        Dim cmd As New OleDbCommand("", cnn)
+        ImpostaComando(cmd, "DELETE FROM " & tabPareti & " WHERE " & campoID & " = ?", ID)
+        cmd.ExecuteNonQuery()
+        cmd.CommandText = "DELETE FROM " & tabMat & " WHERE " & campoID & " = ?"
+        cmd.ExecuteNonQuery()
+        With CondSup.controTerra
+            ImpostaComando(cmd, Inserisci(tabPareti, campoID, ColPareti), ID, descr, Orient, BsupE, BsupI, Rsi, Rse, indBagnato,
+                           .Area, .Perim, .Spess, .Lambda, .Prof, .Hvesp, .Uw, .AreaAp, .Vvento, .Fw, .Umuro, .Upav, .UpavSosp)
+            cmd.ExecuteNonQuery()
+        End With
+        Dim inv As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
+        For i As Integer = 0 To materiali.Count - 1
+            Dim m As ClsMateriale = materiali(i)
+            Dim curva As String = ""
+            If m.Mu = -1 AndAlso m.ur IsNot Nothing Then
+                curva = String.Join(";", m.ur.Select(Function(u, k) u.ToString("R", inv) & " " & m.sd(k).ToString("R", inv)))
+            End If
+            ImpostaComando(cmd, Inserisci(tabMat, campoID, ColMat), ID, i, m.cat, m.ID, m.descr, m.descrMulti, m.bUte, m.Spess, m.Rho, m.Lambda, m.C, m.Mu,
+                           m.Orient, m.EpsEst, m.EpsInt, m.Vent, m.areaVent, curva)
+            cmd.ExecuteNonQuery()
+        Next
+        Try
+            CondSup.Salva(cnn, ID)
+        Catch ex As Exception
+            ' L'archivio dell'utente non ha condInt: la struttura che se ne riprende segue le
+            ' condizioni interne del progetto.
+        End Try
     End Sub
+
+    ''' <summary>
+    ''' Legge la struttura ID e i suoi strati come Salva li ha scritti e ne calcola i risultati. Le
+    ''' condizioni interne (condInt) le legge ApriProg.
+    ''' </summary>
+    Public Sub Apri(cnn As OleDbConnection, tabPareti As String, tabMat As String, campoID As String, ID As Integer, x As String)
+        Dim cmd As New OleDbCommand("SELECT * FROM " & tabPareti & " WHERE " & campoID & " = ?", cnn)
+        cmd.Parameters.AddWithValue("", ID)
+        Dim rst As OleDbDataReader = cmd.ExecuteReader
+        If rst.Read Then
+            descr = rst("descr").ToString
+            ' Orient e BsupE riportano Rsi e Rse alla norma: i valori scritti vengono dopo.
+            Orient = CInt(rst("orient"))
+            BsupE = CInt(rst("bSupE"))
+            BsupI = CInt(rst("bSupI"))
+            Rsi = CDbl(rst("Rsi"))
+            Rse = CDbl(rst("Rse"))
+            indBagnato = CInt(rst("indBagnato"))
+            With CondSup.controTerra
+                .Area = CDbl(rst("area"))
+                .Perim = CDbl(rst("perim"))
+                .Spess = CDbl(rst("spessT"))
+                .Lambda = CDbl(rst("lambdaT"))
+                .Prof = CDbl(rst("prof"))
+                .Hvesp = CDbl(rst("hVesp"))
+                .Uw = CDbl(rst("Uw"))
+                .AreaAp = CDbl(rst("areaAp"))
+                .Vvento = CDbl(rst("vVento"))
+                .Fw = CDbl(rst("fw"))
+                .Umuro = CDbl(rst("Umuro"))
+                ' Come in FrmParete.AggiornaDati la U di pavimento scritta per ultima è quella del lato
+                ' esterno: UpavSosp su vespaio (BsupE 3), altrimenti Upav.
+                If BsupE = 3 Then .Upav = CDbl(rst("Upav"))
+                .UpavSosp = CDbl(rst("UpavSosp"))
+                If BsupE <> 3 Then .Upav = CDbl(rst("Upav"))
+            End With
+        End If
+        rst.Close()
+        cmd.CommandText = "SELECT * FROM " & tabMat & " WHERE " & campoID & " = ? ORDER BY nr"
+        rst = cmd.ExecuteReader
+        materiali.Clear()
+        Do While rst.Read
+            ' Nell'ordine di ClsMateriale.Clone: cat per prima, poi i setter ricalcolano lo strato.
+            Dim m As New ClsMateriale With {.cat = rst("cat").ToString}
+            m.descr = rst("descr").ToString
+            m.descrMulti = rst("descrMulti").ToString
+            m.Spess = CDbl(rst("spess"))
+            m.Lambda = CDbl(rst("lambda"))
+            m.Rho = CDbl(rst("rho"))
+            m.C = CDbl(rst("C"))
+            m.Mu = CDbl(rst("mu"))
+            m.Orient = CInt(rst("orient"))
+            m.EpsEst = CDbl(rst("epsEst"))
+            m.EpsInt = CDbl(rst("epsInt"))
+            m.Vent = CByte(rst("vent"))
+            m.areaVent = CDbl(rst("areaVent"))
+            m.bUte = CByte(rst("bUte"))
+            m.ID = CInt(rst("ID"))
+            Dim curva As String = rst("sdvar").ToString
+            If curva <> "" Then
+                Dim punti() As String = curva.Split(";"c)
+                ReDim m.ur(punti.Length - 1)
+                ReDim m.sd(punti.Length - 1)
+                For k As Integer = 0 To punti.Length - 1
+                    m.ur(k) = Double.Parse(punti(k).Split(" "c)(0), Globalization.CultureInfo.InvariantCulture)
+                    m.sd(k) = Double.Parse(punti(k).Split(" "c)(1), Globalization.CultureInfo.InvariantCulture)
+                Next
+            End If
+            materiali.Add(m)
+        Loop
+        rst.Close()
+        CalcMassaSup()
+        CalcU()
+        CalcF()
+    End Sub
+
+    ''' <summary>Crea le due tabelle (nell'archivio dell'utente che non le ha ancora).</summary>
     Public Sub CreaTabella(cnn As OleDbConnection, tabPareti As String, tabMat As String, campoID As String, x As String)
+        Dim cmd As New OleDbCommand("CREATE TABLE " & tabPareti & " (" & campoID & " INTEGER, " & ColPareti & ")", cnn)
+        cmd.ExecuteNonQuery()
+        cmd.CommandText = "CREATE TABLE " & tabMat & " (" & campoID & " INTEGER, " & ColMat & ")"
+        cmd.ExecuteNonQuery()
     End Sub
 End Class

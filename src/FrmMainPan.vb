@@ -193,6 +193,9 @@ Public Class FrmMainPan
         'Rimozione dei nodi pareti precedenti
         Dim index As Integer
 
+        ' Removing the selected node would select another one and open its form (the report
+        ' dialog, say), so the project node, which CaricaProg shows anyway, is selected first.
+        trvProg.SelectedNode = trvProg.Nodes(0)
         ' Removing backwards keeps the remaining indices valid.
         For k = trvProg.Nodes(0).Nodes("ndPareti").Nodes.Count - 1 To 0 Step -1
             trvProg.Nodes(0).Nodes("ndPareti").Nodes.RemoveAt(k)
@@ -309,7 +312,7 @@ Public Class FrmMainPan
             Exit Sub
         End If
 
-        If SalvaArch() > 0 Then
+        If SalvaArch() <> -2 Then
             MessageBox.Show("Salvataggio effettuato")
         End If
     End Sub

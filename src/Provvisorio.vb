@@ -49,15 +49,6 @@ Public Module modGrafProvvisorio
     End Sub
 End Module
 
-Public Class FrmApriPar
-    Inherits Form
-    Public parete As ClsParetePan
-End Class
-
-Public Class FrmArchMat
-    Inherits Form
-End Class
-
 Public Class FrmFattTemp
     Inherits Form
     Public IDpar As Integer
@@ -71,10 +62,4 @@ End Class
 Public Class FrmSelRel
     Inherits Form
     Public IDpar As Integer
-End Class
-
-Public Class frmSalvaProgToArch
-    Inherits Form
-    Public lblSalva As New Label
-    Public R As Integer
 End Class

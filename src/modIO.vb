@@ -44,7 +44,7 @@ Module modIO
     ''' OleDb binds "?" placeholders by position, not name, so values must be passed in placeholder
     ''' order. Nothing is sent as an empty string.
     ''' </summary>
-    Private Sub ImpostaComando(cmd As OleDb.OleDbCommand, sql As String, ParamArray valori() As Object)
+    Friend Sub ImpostaComando(cmd As OleDb.OleDbCommand, sql As String, ParamArray valori() As Object)
         cmd.CommandText = sql
         cmd.Parameters.Clear()
         For Each v As Object In valori
@@ -270,9 +270,9 @@ Module modIO
         If rst Is Nothing Then
             IDpar = 1
         ElseIf rst.HasRows Then
-            ' With 1 or -1 the custom dialog asks, and its result R replaces bSal. A negative
-            ' answer is returned at once.
-            If bProg = 1 Or bProg = -1 Then
+            ' With 1 the custom dialog asks, and its result R replaces bSal: 1 overwrites this
+            ' one, -1 this one and the following without asking, -2 stops before this one.
+            If bProg = 1 Then
                 With frmSalvaProgToArch
                     .lblSalva.Text = "Elemento " & p.descr & " già presente. Sovrascrivere?"
                     .ShowDialog()
@@ -281,7 +281,10 @@ Module modIO
                     .Dispose()
                 End With
                 'bloccare l'apertura
-                If bSal < 0 Then Return bSal ' rimpiazzato con -1, -2 ovvero andare avanti senza dialogo o terminare
+                If bSal = -2 Then
+                    rst.Close()
+                    Return bSal
+                End If
             ElseIf bProg = 0 Then
                 If MessageBox.Show("Elemento " & p.descr & " già presente, sovrascrivere?", "Salva", MessageBoxButtons.YesNo) = DialogResult.No Then
                     rst.Close()
@@ -486,7 +489,11 @@ Module modIO
             End With
         Loop
         rst.Close()
-
+        ' Le condizioni interne si leggono dopo le strutture: solo ora se ne calcolano le verifiche.
+        prog.condInt.Calcola()
+        For Each p As ClsParetePan In prog.pareti
+            p.CalcU()
+        Next
 
 
     End Sub
