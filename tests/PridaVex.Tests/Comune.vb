@@ -7,7 +7,7 @@ Imports Xunit
 ''' <summary>
 ''' Starts each test as the program starts, for a new user: the user folder ~/URSA (under the HOME
 ''' that prove.runsettings gives the tests) is removed, then ImpostaDBursa opens the databases
-''' beside the program and copies the user's database anew.
+''' beside the program and copies the user's database anew, and the trial is checked.
 ''' </summary>
 Public MustInherit Class ProvaProgramma
     Implements IDisposable
@@ -17,6 +17,8 @@ Public MustInherit Class ProvaProgramma
         Assert.StartsWith("/tmp/pridavex-prove", documenti)
         If Directory.Exists(documenti & "/URSA") Then Directory.Delete(documenti & "/URSA", True)
         PridaVex.ImpostaDBursa()
+        ' as the program starts: every test runs behind the trial gate, within its 30 days
+        Assert.True(PridaVex.verifAttiv() > 0)
     End Sub
 
     ''' <summary>Runs azione and closes every modal window it shows; returns the texts they showed.</summary>

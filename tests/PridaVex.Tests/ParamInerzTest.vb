@@ -3,6 +3,7 @@ Imports PridaVex
 Imports Xunit
 
 Public Class ParamInerzTest
+    Inherits ProvaProgramma
 
     ''' <summary>
     ''' One layer, 0.20 m, lambda 1, rho 2000, c 1000, Rsi 0.13, Rse 0.04 (UNI EN ISO 13786):
