@@ -118,12 +118,7 @@ Public Class FrmMainPan
     End Sub
 
     Private Sub GuidaMenuItem_Click(sender As Object, e As EventArgs) Handles GuidaMenuItem.Click
-        ' Mono hands no document to the desktop (Win32Exception): there xdg-open does it.
-        Try
-            Process.Start(percorsoAppl & "\MANUALE\PRIDAVEX4.2-Manuale.pdf")
-        Catch ex As System.ComponentModel.Win32Exception
-            Process.Start("xdg-open", """" & percorsoAppl & "/MANUALE/PRIDAVEX4.2-Manuale.pdf""")
-        End Try
+        ApriDocumento(percorsoAppl & "\MANUALE\PRIDAVEX4.2-Manuale.pdf")
 
     End Sub
 

@@ -528,11 +528,7 @@ Public Class FrmRtfRep
             ' JPEG file for the document.
             GraficoUrsa(picInterf, VAP.Parete, 10, 10, 10, 20, 1, "", 0, 0, 1)
             GrafInterf(picInterf, VAP, 10, 10, 10, 20)
-            ' Written through a FileStream: Image.Save hands the path to GDI+, which does not map
-            ' "\" under Mono.
-            Using fs As New FileStream(percorsotemp & "\interfacce" & ind & ".jpg", FileMode.Create)
-                picInterf.Image.Save(fs, System.Drawing.Imaging.ImageFormat.Jpeg)
-            End Using
+            SalvaImmagine(picInterf.Image, percorsotemp & "\interfacce" & ind & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
 
             sam = sezione.AddParagraph
             sam.Format.Alignment = ParagraphAlignment.Center
@@ -600,9 +596,7 @@ Public Class FrmRtfRep
             GraficoUrsa(picInterf, VAP.Parete, 10, 10, 10, 20, 0, "", 0, 0, 1)
             GrafInterf(picInterf, VAP, 10, 10, 10, 20)
             GrafBagnato(picInterf, VAP.Parete, VAP.Parete.indBagnato, 10, 10, 10, 20)
-            Using fs As New FileStream(percorsotemp & "\interfAsciug.jpg", FileMode.Create)
-                picInterf.Image.Save(fs, System.Drawing.Imaging.ImageFormat.Jpeg)
-            End Using
+            SalvaImmagine(picInterf.Image, percorsotemp & "\interfAsciug.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
 
             sezione.AddImage(percorsotemp & "\interfAsciug.jpg")
             sezione.AddParagraph()
@@ -610,9 +604,7 @@ Public Class FrmRtfRep
             ' GrafCond draws this report's VAP and must run before picCond.Image is saved.
             FrmAsciug.GrafCond(VAP)
             ScriviTabCond(sezione, VAP, 1)
-            Using fs As New FileStream(percorsotemp & "\asciug.jpg", FileMode.Create)
-                FrmAsciug.picCond.Image.Save(fs, System.Drawing.Imaging.ImageFormat.Jpeg)
-            End Using
+            SalvaImmagine(FrmAsciug.picCond.Image, percorsotemp & "\asciug.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
             sam = sezione.AddParagraph()
             sam.Format.Alignment = ParagraphAlignment.Center
             sam.AddImage(percorsotemp & "\asciug.jpg")
@@ -1782,9 +1774,7 @@ Public Class FrmRtfRep
 
         Grafica.DrawImage(imm, 0, 0, wpix, Hpix)
 
-        Using fs As New FileStream(foto2, FileMode.Create)
-            BitMapImage.Save(fs, Imaging.ImageFormat.Png)
-        End Using
+        SalvaImmagine(BitMapImage, foto2, Imaging.ImageFormat.Png)
 
         Return foto2
 
@@ -1940,13 +1930,8 @@ Public Class FrmRtfRep
 
             pdf.PdfDocument.Save(nome)
 
-            ' Opens the saved file with the program the system associates with .pdf. Mono hands no
-            ' document to the desktop (Win32Exception): there xdg-open does it.
-            Try
-                System.Diagnostics.Process.Start(nome)
-            Catch ex As System.ComponentModel.Win32Exception
-                System.Diagnostics.Process.Start("xdg-open", """" & nome & """")
-            End Try
+            ' Opens the saved file with the program the system associates with .pdf.
+            ApriDocumento(nome)
         End If
     End Sub
     Private Sub BtnFirst_Click(sender As Object, e As EventArgs) Handles btnFirst.Click

@@ -19,6 +19,18 @@ Module modCom
     Public colTerra As Color = Color.FromArgb(253, 155, 0)
 
     ''' <summary>
+    ''' Apre un documento con il programma che il sistema associa al suo tipo. Mono non passa
+    ''' i documenti al desktop (Win32Exception): lì lo apre xdg-open.
+    ''' </summary>
+    Public Sub ApriDocumento(ByVal file As String)
+        Try
+            Process.Start(file)
+        Catch ex As System.ComponentModel.Win32Exception
+            Process.Start("xdg-open", """" & file.Replace("\", "/") & """")
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Avvia il software
     ''' </summary>
     ''' <param name="giorni">Giorni rimanenti prima della scadenza</param>

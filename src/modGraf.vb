@@ -184,13 +184,20 @@ Module modGraf
         Return CSng(xs(j) + (pos - j) * (xs(j + 1) - xs(j)))
     End Function
 
-    ' Il disegno finito va nella PictureBox o, senza, in un file JPEG attraverso un FileStream, che
-    ' come File accetta i percorsi con "\" (MONO_IOMAP).
+    ''' <summary>
+    ''' Salva un'immagine attraverso un FileStream, che come File accetta i percorsi con "\"
+    ''' (MONO_IOMAP); Image.Save passa il percorso a GDI+, che sotto Mono non lo converte.
+    ''' </summary>
+    Public Sub SalvaImmagine(img As Image, file As String, formato As ImageFormat)
+        Using fs As New IO.FileStream(file, IO.FileMode.Create)
+            img.Save(fs, formato)
+        End Using
+    End Sub
+
+    ' Il disegno finito va nella PictureBox o, senza, in un file JPEG.
     Private Sub Consegna(bmp As Bitmap, pic As PictureBox, file As String)
         If pic Is Nothing Then
-            Using fs As New IO.FileStream(file, IO.FileMode.Create)
-                bmp.Save(fs, ImageFormat.Jpeg)
-            End Using
+            SalvaImmagine(bmp, file, ImageFormat.Jpeg)
             bmp.Dispose()
         Else
             If pic.Image IsNot Nothing Then pic.Image.Dispose()
