@@ -114,6 +114,10 @@ Public Class ClsGlaser
         Dim n As Integer = strati.Count
         Dim rc(n), x(n), ps(n), p(n), phi(n) As Double
         Dim piano(n) As Boolean
+        Dim acqua(n), g(n) As Double
+        For k As Integer = 0 To n
+            acqua(k) = interfacce(k).Ma(m - 1)
+        Next
         ' Resistenze termiche dall'aria esterna; Rse solo senza strato fortemente ventilato.
         rc(k0) = If(Parete.Bvent = 0, Parete.Rse, 0)
         For k As Integer = k0 + 1 To n
@@ -133,33 +137,53 @@ Public Class ClsGlaser
                 Dim mat As ClsMateriale = strati(k - 1)
                 x(k) = x(k - 1) + fraz(k - 1) * If(mat.Mu = -1, mat.SdVar(phi(k - 1)), mat.Mu * mat.Spess)
             Next
-            Pressioni(x, ps, p, piano, c.Pe(mc), c.Pi(mc), m)
+            Pressioni(x, ps, p, piano, c.Pe(mc), c.Pi(mc), acqua)
             For k As Integer = 1 To n
                 phi(k - 1) = Math.Min(1, (p(k - 1) / ps(k - 1) + p(k) / ps(k)) / 2)
             Next
         Next
         ' Nelle interfacce di condensa g = δ0 (flusso entrante dall'interno - uscente verso l'esterno).
+        ' Se un'interfaccia asciuga entro il mese (dopo t1 giorni), i flussi valgono fin lì; poi le
+        ' pressioni si ricalcolano senza quel piano per i giorni che restano. Gc dell'interfaccia che
+        ' asciuga è il suo flusso per il resto del mese, come se continuasse.
         Dim giorni As Integer = GiorniMese(mc)
         For k As Integer = 0 To n
-            Dim e As ClsInterfaccia = interfacce(k)
-            e.P(m) = p(k)
-            e.Ps(m) = ps(k)
-            If piano(k) Then e.Gc(m) = Delta0 * giorni * 86400 * (Pend(x, p, k, k + 1) - Pend(x, p, k - 1, k))
-            e.Ma(m) = e.Ma(m - 1) + e.Gc(m)
-            If e.Ma(m) < 0 Then
-                e.t1 = giorni * e.Ma(m - 1) / -e.Gc(m)
-                e.Ma(m) = 0
-            End If
+            interfacce(k).P(m) = p(k)
+            interfacce(k).Ps(m) = ps(k)
+            interfacce(k).Gc(m) = 0
         Next
+        Dim t As Double = 0
+        Do
+            Dim dt As Double = giorni - t
+            For k As Integer = 0 To n
+                g(k) = If(piano(k), Delta0 * 86400 * (Pend(x, p, k, k + 1) - Pend(x, p, k - 1, k)), 0)
+                If g(k) < 0 Then dt = Math.Min(dt, acqua(k) / -g(k))
+            Next
+            For k As Integer = 0 To n
+                Dim e As ClsInterfaccia = interfacce(k)
+                If g(k) < 0 AndAlso acqua(k) / -g(k) <= dt Then
+                    e.Gc(m) += g(k) * (giorni - t)
+                    e.t1 = t + dt
+                    acqua(k) = 0
+                Else
+                    e.Gc(m) += g(k) * dt
+                    acqua(k) += g(k) * dt
+                End If
+                e.Ma(m) = acqua(k)
+            Next
+            t += dt
+            If t >= giorni Then Exit Do
+            Pressioni(x, ps, p, piano, c.Pe(mc), c.Pi(mc), acqua)
+        Loop
     End Sub
 
     ''' <summary>
     ''' Pressioni di vapore: fissate pe sulla prima interfaccia all'aria esterna, pi sulla superficie
-    ''' interna e la pressione di saturazione dove resta condensa dal mese prima. Fra due punti fissati
+    ''' interna e la pressione di saturazione dove resta acqua (acqua > 0). Fra due punti fissati
     ''' la pressione è la spezzata più alta che non supera la pressione di saturazione, cioè
     ''' l'inviluppo convesso inferiore dei punti (sd, psat): i suoi vertici sono i piani di condensa.
     ''' </summary>
-    Private Sub Pressioni(x() As Double, ps() As Double, p() As Double, piano() As Boolean, pe As Double, pi As Double, m As Integer)
+    Private Sub Pressioni(x() As Double, ps() As Double, p() As Double, piano() As Boolean, pe As Double, pi As Double, acqua() As Double)
         Dim n As Integer = x.Length - 1
         Dim y() As Double = CType(ps.Clone(), Double())
         y(k0) = pe
@@ -176,7 +200,7 @@ Public Class ClsGlaser
                 h.RemoveAt(h.Count - 1)
             Loop
             h.Add(k)
-            If k = n OrElse interfacce(k).Ma(m - 1) > 0 Then
+            If k = n OrElse acqua(k) > 0 Then
                 For i As Integer = 1 To h.Count - 1
                     For kk As Integer = h(i - 1) + 1 To h(i) - 1
                         p(kk) = Interp(x(kk), x(h(i - 1)), x(h(i)), y(h(i - 1)), y(h(i)))

@@ -95,4 +95,22 @@ Public Class GlaserTest
         Assert.Equal(21, frm.grdCond.RowCount)
         frm.Dispose()
     End Sub
+
+    ''' <summary>
+    ''' Ottobre, 30 % dentro (pi 701.09 Pa), strato 1 a tenuta (sd 10000 m), strato 2 di 0.006 m bagnato:
+    ''' θ 4.865 °C sulla barriera (psat 863.67), 8.919 °C a metà (psat 1141.18); sd 0.3 m per metà. La
+    ''' barriera riceve δ0 ((1141.18 - 863.67) / 0.3 - (863.67 - 500) / 10000) = 15.98 g/m² al giorno; lo
+    ''' strato bagnato perde 41.33 g/m² al giorno e asciuga in 24.19 giorni, quando la barriera ha
+    ''' 386.70 g/m². Nei 6.81 giorni che restano la barriera perde verso l'interno
+    ''' δ0 ((863.67 - 701.09) / 0.6 - 363.67 / 10000) = 4.68 g/m² al giorno: 354.82 g/m² a fine mese.
+    ''' </summary>
+    <Fact>
+    Public Sub InterfacciaCheAsciugaAMetaMese()
+        Dim p As ClsParetePan = Parete(30, 1000000, 0.006)
+        p.indBagnato = 2
+        Dim vap As New ClsGlaser(p)
+        vap.CalcTempoAsciug()
+        Assert.Equal({0.35482, 0}, {vap.interfacce(1).Ma(1), vap.interfacce(2).Ma(1)}.Select(Function(x) Math.Round(x, 5)))
+        Assert.Equal(24.19, vap.interfacce(2).t1, 2)
+    End Sub
 End Class
