@@ -298,14 +298,14 @@ Public Class FrmRtfRep
             sec.AddParagraph()
             Dim VAP As New ClsGlaser(parete)
             VAP.CalcTempoAsciug()
-            ScriviAsciug(sec, VAP)
+            ScriviAsciug(sec, VAP, ind)
         End If
 
         ' The inertial section needs BsupE = 4.
         If bSelRel(8) = 1 And parete.BsupE = 4 Then
             sec.AddParagraph()
             Dim te As New ClsTempEst(parete)
-            ScriviTempest(sec, te)
+            ScriviTempest(sec, te, ind)
         End If
     End Sub
     ''' <summary>
@@ -577,7 +577,7 @@ Public Class FrmRtfRep
         End If
 
     End Sub
-    Private Sub ScriviAsciug(ByRef sezione As Section, ByRef VAP As ClsGlaser)
+    Private Sub ScriviAsciug(ByRef sezione As Section, ByRef VAP As ClsGlaser, ByVal ind As Integer)
 
         Dim percorsotemp As String = My.Computer.FileSystem.SpecialDirectories.Temp
         Dim sam As MigraDoc.DocumentObjectModel.Paragraph
@@ -596,18 +596,18 @@ Public Class FrmRtfRep
             GraficoUrsa(picInterf, VAP.Parete, 10, 10, 10, 20, 0, "", 0, 0, 1)
             GrafInterf(picInterf, VAP, 10, 10, 10, 20)
             GrafBagnato(picInterf, VAP.Parete, VAP.Parete.indBagnato, 10, 10, 10, 20)
-            SalvaImmagine(picInterf.Image, percorsotemp & "\interfAsciug.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            SalvaImmagine(picInterf.Image, percorsotemp & "\interfAsciug" & ind & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
 
-            sezione.AddImage(percorsotemp & "\interfAsciug.jpg")
+            sezione.AddImage(percorsotemp & "\interfAsciug" & ind & ".jpg")
             sezione.AddParagraph()
 
             ' GrafCond draws this report's VAP and must run before picCond.Image is saved.
             FrmAsciug.GrafCond(VAP)
             ScriviTabCond(sezione, VAP, 1)
-            SalvaImmagine(FrmAsciug.picCond.Image, percorsotemp & "\asciug.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            SalvaImmagine(FrmAsciug.picCond.Image, percorsotemp & "\asciug" & ind & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
             sam = sezione.AddParagraph()
             sam.Format.Alignment = ParagraphAlignment.Center
-            sam.AddImage(percorsotemp & "\asciug.jpg")
+            sam.AddImage(percorsotemp & "\asciug" & ind & ".jpg")
             sezione.AddParagraph()
 
             sam = sezione.AddParagraph()
@@ -883,7 +883,7 @@ Public Class FrmRtfRep
 
     End Sub
 
-    Private Sub ScriviTempest(ByRef sezione As Section, ByRef te As ClsTempEst)
+    Private Sub ScriviTempest(ByRef sezione As Section, ByRef te As ClsTempEst, ByVal ind As Integer)
 
         sezione.AddParagraph("Verifica inerziale", "Heading2")
         sezione.AddParagraph()
@@ -943,7 +943,7 @@ Public Class FrmRtfRep
         write(0).MergeDown = 3
         Dim percorsotemp As String = My.Computer.FileSystem.SpecialDirectories.Temp
 
-        Dim nomefile As String = percorsotemp & "\te.jpg"
+        Dim nomefile As String = percorsotemp & "\te" & ind & ".jpg"
         GraficoTE(Nothing, te, nomefile, 400, 250)
         write(0).AddImage(nomefile)
         write(1).VerticalAlignment = VerticalAlignment.Bottom
@@ -1839,6 +1839,7 @@ Public Class FrmRtfRep
             ' Imposta margini. MigraDoc 6 forbids changing DefaultPageSetup, so they go on each
             ' section.
             sezione.PageSetup.LeftMargin = "2cm"
+            sezione.PageSetup.RightMargin = doc.DefaultPageSetup.RightMargin
             sezione.PageSetup.TopMargin = "4cm"
             sezione.PageSetup.BottomMargin = "4cm"
             sezione.PageSetup.OddAndEvenPagesHeaderFooter = True

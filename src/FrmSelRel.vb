@@ -22,7 +22,9 @@ Public Class FrmSelRel
             FrmRtfRep.bSelRel(CInt(chk.Tag)) = If(chk.Checked, 1, 0)
         Next
         FrmRtfRep.IDpar = IDpar
-        FrmRtfRep.fFoto = txtFoto.Text.Trim
+        ' Una copia ridotta alla larghezza della pagina (16 cm, alta al più 12); senza immagine o con un
+        ' file illeggibile RidFoto dà Nothing, che vale "" (nessuna immagine).
+        FrmRtfRep.fFoto = FrmRtfRep.RidFoto(txtFoto.Text.Trim, 16, 12, 150)
         DialogResult = DialogResult.OK
         FrmRtfRep.Show()
     End Sub

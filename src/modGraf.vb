@@ -187,11 +187,37 @@ Module modGraf
     ''' <summary>
     ''' Salva un'immagine attraverso un FileStream, che come File accetta i percorsi con "\"
     ''' (MONO_IOMAP); Image.Save passa il percorso a GDI+, che sotto Mono non lo converte.
+    ''' libgdiplus non scrive la risoluzione nel file, e la relazione porrebbe l'immagine a 72 dpi:
+    ''' la si scrive qui (densità JFIF o blocco pHYs del PNG), 96 dpi se l'immagine non ne ha.
     ''' </summary>
     Public Sub SalvaImmagine(img As Image, file As String, formato As ImageFormat)
-        Using fs As New IO.FileStream(file, IO.FileMode.Create)
-            img.Save(fs, formato)
+        Dim dpi As Integer = If(img.HorizontalResolution > 0, CInt(img.HorizontalResolution), 96)
+        Dim b As New List(Of Byte)
+        Using ms As New IO.MemoryStream
+            img.Save(ms, formato)
+            b.AddRange(ms.ToArray)
         End Using
+        Dim dpiBE() As Byte = {CByte(dpi >> 8), CByte(dpi And 255)}
+        If formato.Equals(ImageFormat.Jpeg) AndAlso Text.Encoding.ASCII.GetString(b.ToArray, 6, 5) = "JFIF" & vbNullChar AndAlso b(13) = 0 Then
+            ' unità 1 = punti per pollice, poi densità orizzontale e verticale
+            b(13) = 1
+            b.RemoveRange(14, 4)
+            b.InsertRange(14, dpiBE.Concat(dpiBE))
+        ElseIf formato.Equals(ImageFormat.Png) AndAlso Not Text.Encoding.ASCII.GetString(b.ToArray).Contains("pHYs") Then
+            ' dopo IHDR (8 + 25 byte): punti per metro in x e y, unità 1 = metro, CRC del tipo e dei dati
+            Dim ppm() As Byte = BitConverter.GetBytes(CUInt(Math.Round(dpi / 0.0254))).Reverse.ToArray
+            Dim blocco As New List(Of Byte)(Text.Encoding.ASCII.GetBytes("pHYs").Concat(ppm).Concat(ppm).Concat({CByte(1)}))
+            Dim crc As UInteger = &HFFFFFFFFUI
+            For Each x As Byte In blocco
+                crc = crc Xor x
+                For k As Integer = 1 To 8
+                    crc = If((crc And 1UI) <> 0, (crc >> 1) Xor &HEDB88320UI, crc >> 1)
+                Next
+            Next
+            blocco.AddRange(BitConverter.GetBytes(Not crc).Reverse)
+            b.InsertRange(33, BitConverter.GetBytes(9).Reverse.Concat(blocco))
+        End If
+        IO.File.WriteAllBytes(file, b.ToArray)
     End Sub
 
     ' Il disegno finito va nella PictureBox o, senza, in un file JPEG.

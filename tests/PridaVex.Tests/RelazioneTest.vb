@@ -48,7 +48,9 @@ Public Class RelazioneTest
     ''' Il progetto con due pareti verso l'esterno e le parti 1, 3, 5 e 8: la prima sezione ha i dati
     ''' e il riassunto, poi una sezione per parete con i soli titoli chiesti (l'asciugatura, non
     ''' chiesta, manca comunque senza strato bagnato); il PDF ha le pagine che dicono l'anteprima e
-    ''' l'intestazione "Pagina N di M".
+    ''' l'intestazione "Pagina N di M". Ogni parete ha i suoi file dei grafici (il PDF li legge solo
+    ''' alla fine), e il disegno degli strati di 200 pixel, a 96 dpi, misura 150 punti (5.3 cm nella
+    ''' sua cella di 6.5 cm).
     ''' </summary>
     <Fact>
     Public Sub RelazioneDelProgettoConLePartiScelte()
@@ -60,6 +62,8 @@ Public Class RelazioneTest
             Assert.Equal({"Struttura " & i & ": Parete " & i, "Descrizione struttura", "Condizioni esterne e interne",
                           "Verifica della condensa interstiziale", "Verifica inerziale"}, Titoli(doc.Sections(i), "Heading1", "Heading2"))
         Next
+        Assert.Empty(Immagini(doc.Sections(1)).Intersect(Immagini(doc.Sections(2))))
+        Assert.Equal(150, PdfSharp.Drawing.XImage.FromFile(Immagini(doc.Sections(1)).First).PointWidth, 1)
         Dim pdf As New PdfDocumentRenderer With {.Document = doc.Clone}
         pdf.RenderDocument()
         Dim pagine As Integer = pdf.PdfDocument.PageCount
@@ -102,6 +106,12 @@ Public Class RelazioneTest
 
     Private Shared Function Titoli(sez As Section, ParamArray stili() As String) As IEnumerable(Of String)
         Return sez.Elements.OfType(Of Paragraph).Where(Function(p) stili.Contains(p.Style)).Select(Function(p) Testo(p))
+    End Function
+
+    ''' <summary>I file delle immagini nelle tabelle della sezione.</summary>
+    Private Shared Function Immagini(sez As Section) As IEnumerable(Of String)
+        Return sez.Elements.OfType(Of Table).SelectMany(Function(t) t.Rows.Cast(Of Row)).SelectMany(Function(r) r.Cells.Cast(Of Cell)) _
+            .SelectMany(Function(c) c.Elements.OfType(Of Shapes.Image)).Select(Function(im) im.Name)
     End Function
 
     Private Shared Function Testo(c As Cell) As String
