@@ -422,7 +422,7 @@ Public Class FrmClima
         If rbt.Checked Then
 
             prog.clima.IndGG = CType(rbt.Tag, Byte)
-            lblGG.Text = prog.clima.GG.ToString("0")
+            ScriviDatiStag()
 
         End If
 

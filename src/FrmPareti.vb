@@ -211,7 +211,7 @@ Public Class FrmPareti
             Aggiorna()
             FrmMainPan.AggiornaNodo(prog.pareti.Item(i - 1), i)
             FrmMainPan.AggiornaNodo(str, i + 1)
-            grdPareti.Rows(i - 1).Cells(0).Selected = True
+            grdPareti.CurrentCell = grdPareti.Rows(i - 1).Cells(0)
         End If
     End Sub
 
@@ -227,7 +227,7 @@ Public Class FrmPareti
             Aggiorna()
             FrmMainPan.AggiornaNodo(prog.pareti.Item(i), i + 1)
             FrmMainPan.AggiornaNodo(str, i + 2)
-            grdPareti.Rows(i + 1).Cells(0).Selected = True
+            grdPareti.CurrentCell = grdPareti.Rows(i + 1).Cells(0)
         End If
     End Sub
 

@@ -96,6 +96,26 @@ Public Class StruttureTest
         frm.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' FrmPareti: "Giù" due volte e poi "Su" spostano sempre la struttura scelta, B della seconda
+    ''' riga (ABCD, ACBD, ACDB, ACBD), perché la riga spostata resta quella corrente.
+    ''' </summary>
+    <Fact>
+    Public Sub SuEGiuSpostanoSempreLaStessaStruttura()
+        Dim frm As New FrmPareti
+        prog = New ClsProgPan
+        For Each d In {"A", "B", "C", "D"}
+            prog.pareti.Add(New ClsParetePan(prog.clima) With {.descr = d})
+        Next
+        Gestore(frm, "FrmProg_Activated", frm, EventArgs.Empty)
+        frm.grdPareti.CurrentCell = frm.grdPareti.Rows(1).Cells(0)
+        For Each nome In {"BtnGiu_Click", "BtnGiu_Click", "BtnSu_Click"}
+            Gestore(frm, nome, frm, EventArgs.Empty)
+        Next
+        Assert.Equal("ACBD", String.Concat(prog.pareti.Select(Function(p) p.descr)))
+        frm.Dispose()
+    End Sub
+
     ''' <summary>Categoria, fonte, prima riga della lista e "Aggiungi", come li sceglie l'utente.</summary>
     Private Sub AggiungiStrato(frm As FrmParete, cat As String, fonte As RadioButton)
         frm.cboCat.SelectedIndex = frm.cboCat.Items.Cast(Of String).ToList.FindIndex(Function(x) x.StartsWith(cat))
