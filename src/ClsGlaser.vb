@@ -150,7 +150,6 @@ Public Class ClsGlaser
         For k As Integer = 0 To n
             interfacce(k).P(m) = p(k)
             interfacce(k).Ps(m) = ps(k)
-            interfacce(k).Gc(m) = 0
         Next
         Dim t As Double = 0
         Do
