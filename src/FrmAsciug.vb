@@ -178,6 +178,7 @@ Public Class FrmAsciug
                     y1 = CInt(oTop + height - interf.Ma(0) * height / cMa)
                     Penna.Color = Color.FromArgb(pti * 255, ptj * 255, ptk * 255)
 
+                    Brush1.Dispose()
                     Brush1 = New SolidBrush(Penna.Color)
                     ' & binds looser than -, so nInterf - 1 is computed before joining the text.
                     g.DrawString("Interfaccia " & nInterf - 1, ft, Brush1, oLeft + width + 61, ordina - ft.GetHeight / 2, sf)
@@ -204,9 +205,11 @@ Public Class FrmAsciug
             End If
         End If
         g.Flush()
+        picCond.Image?.Dispose()
         picCond.Image = bmp
         g.Flush()
         g.Dispose()
+        Brush1.Dispose()
         Penna.Dispose()
         ft.Dispose()
     End Sub

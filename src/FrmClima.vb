@@ -27,6 +27,7 @@ Public Class FrmClima
                 cboProv.Items.Add(reg("sigla").ToString & " - " & reg("prov").ToString)
             Loop
         End If
+        reg.Close()
 
         ZenvozoForm.MesiGrd(grdCli, 0)
 

@@ -273,12 +273,13 @@ Public Class FrmMainPan
         Dim Salva As SaveFileDialog = New SaveFileDialog With {
             .Filter = "File PRIDAVEX (*.ursa)|*.ursa"}
         Salva.ShowDialog(Me)
-        sFile = Salva.FileName
 
-        ' A cancelled dialog leaves FileName empty, which stops the save here.
-        If sFile = "" Then
+        ' A cancelled dialog leaves FileName empty, which stops the save here and keeps the
+        ' current file name.
+        If Salva.FileName = "" Then
             Exit Sub
         End If
+        sFile = Salva.FileName
 
         modIO.Salva()
 

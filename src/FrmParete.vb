@@ -29,6 +29,8 @@ Public Class FrmParete
     Private Sub CboCat_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboCat.SelectedIndexChanged
         If cboCat.SelectedIndex >= 0 Then
             IDmat = 0
+            iIni = 0
+            btnPrec.Enabled = False
             For Each rb As RadioButton In grpDati.Controls.OfType(Of RadioButton)
                 rb.Enabled = False
             Next
@@ -251,7 +253,7 @@ Public Class FrmParete
         End If
         ' With 120 records and iIni 50, the label reads "Elementi 51-100 su 120" and "successivi"
         ' is enabled. With no records, it reads "Elementi 1-0 su 0".
-        If i >= iIni + nRec Then
+        If i > iIni + nRec Then
             btnSucc.Enabled = True
             iFin = iIni + nRec
         Else
@@ -270,7 +272,7 @@ Public Class FrmParete
         Dim cmdMat As OleDb.OleDbCommand
         If e.RowIndex < 0 Then Exit Sub
         ' The row header holds the record ID as text, written by CaricaMat. IDmat stays non-zero
-        ' until the category changes.
+        ' until the category or the source changes.
         IDmat = grdMat.Rows(e.RowIndex).HeaderCell.Value
         If provDato = "ute" Or provDato = "ursa" Then
             cmdMat = New OleDb.OleDbCommand
@@ -368,7 +370,7 @@ Public Class FrmParete
             If matColl.Count > 1 Then
                 For i As Integer = 1 To matColl.Count - 1
                     mat = matColl(i).Clone
-                    If IDnew > parete.materiali.Count + i Then
+                    If IDnew + i - 1 > parete.materiali.Count Then
                         parete.materiali.Add(mat)
                     Else
                         parete.materiali.Insert(IDnew + i - 1, mat)
@@ -874,6 +876,8 @@ Public Class FrmParete
         ' The event also fires for the button being unchecked; only the newly checked one sets
         ' provDato.
         If rbt.Checked Then
+            ' A row chosen in the previous source is not a material of this one.
+            IDmat = 0
             provDato = rbt.Tag.ToString
             If provDato = "ursa" Then
                 cboUrsa.Visible = True

@@ -1358,7 +1358,7 @@ Public Class FrmRtfRep
                 write.Cells(4).AddParagraph(parete.materiali(i - 1).descr)
 
                 Dim nir As Integer = 1  'numero di postazioni per righe multiple
-                Do While parete.materiali(i - 1 + nir).descrMulti = desc
+                Do While i + nir <= parete.materiali.Count AndAlso parete.materiali(i - 1 + nir).descrMulti = desc
                     tab.AddRow()
                     Dim wrMulti As Row = tab.Rows(tab.Rows.Count - 1)
 
@@ -1734,10 +1734,10 @@ Public Class FrmRtfRep
     Public Function RidFoto(ByVal foto As String, ByVal w As Double, ByVal maxH As Double, _
                             ByVal pixPo As Integer) As String
 
-        ' Now.ToBinary gives each call its own file name, so logos of different sizes built in one
+        ' A new Guid gives each call its own file name, so logos of different sizes built in one
         ' pass do not overwrite each other. The files stay in the temp folder.
         Dim foto2 As String = My.Computer.FileSystem.SpecialDirectories.Temp & _
-        "\foto" & Now.ToBinary() & "Rid.png"
+        "\foto" & Guid.NewGuid.ToString("N") & "Rid.png"
 
         Dim imm As Image
         Try
@@ -1775,6 +1775,9 @@ Public Class FrmRtfRep
         Grafica.DrawImage(imm, 0, 0, wpix, Hpix)
 
         SalvaImmagine(BitMapImage, foto2, Imaging.ImageFormat.Png)
+        Grafica.Dispose()
+        BitMapImage.Dispose()
+        imm.Dispose()
 
         Return foto2
 
@@ -1964,10 +1967,10 @@ Public Class FrmRtfRep
     ''' </summary>
     Private Sub TxtPag_TextChanged(sender As Object, e As EventArgs) Handles txtPag.TextChanged
         If Not IsNumeric(txtPag.Text) Then Exit Sub
-        If CInt(txtPag.Text) < 1 Then
+        If Val(txtPag.Text) < 1 Then
             txtPag.Text = "1"
         End If
-        If CInt(txtPag.Text) > pagTot Then
+        If Val(txtPag.Text) > pagTot Then
             txtPag.Text = pagTot.ToString
         End If
         view.Page = CInt(txtPag.Text)

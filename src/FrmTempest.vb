@@ -10,6 +10,8 @@ Public Class FrmTempest
     Private Sub frmTempest_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         ' IDpar is 1-based, while prog.pareti is indexed from 0.
         te = New ClsTempEst(prog.pareti.Item(IDpar - 1))
+        ' The new ClsTempEst takes the absorption factor shown in txtAlpha.
+        te.Alpha = Val(VirgPunto(txtAlpha.Text))
         carica()
     End Sub
     Private Sub carica()

@@ -25,24 +25,27 @@ Module ModUrsa
         Command = New OleDbCommand(cmdString, connUrsa)
         Command.Parameters.AddWithValue("@ID", ID)
         Reader = Command.ExecuteReader()
-        While Reader.Read
-            elem = New ClsMateriale
-            ' When the table has no cat column, Reader.Item throws and the category is read from
-            ' tipo instead.
-            Try
-                elem.cat = Reader.Item("cat").ToString
-            Catch ex As Exception
-                elem.cat = Reader.Item("tipo").ToString
-            End Try
-            elem.descr = Reader.Item("descr").ToString
-            elem.Rho = Reader.Item("rho")
-            elem.C = Reader.Item("C") * CalToJ
-            elem.Mu = Reader.Item("mu")
-            elem.Lambda = Reader.Item("lambda")
-            elem.Spess = Reader.Item("spess")
-            ecoll.Add(elem)
-        End While
-        Reader.Close()
+        Try
+            While Reader.Read
+                elem = New ClsMateriale
+                ' When the table has no cat column, Reader.Item throws and the category is read from
+                ' tipo instead.
+                Try
+                    elem.cat = Reader.Item("cat").ToString
+                Catch ex As Exception
+                    elem.cat = Reader.Item("tipo").ToString
+                End Try
+                elem.descr = Reader.Item("descr").ToString
+                elem.Rho = Reader.Item("rho")
+                elem.C = Reader.Item("C") * CalToJ
+                elem.Mu = Reader.Item("mu")
+                elem.Lambda = Reader.Item("lambda")
+                elem.Spess = Reader.Item("spess")
+                ecoll.Add(elem)
+            End While
+        Finally
+            Reader.Close()
+        End Try
         Return ecoll
     End Function
 

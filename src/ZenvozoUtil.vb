@@ -34,7 +34,7 @@ Public NotInheritable Class ZenvozoUtil
 
     End Function
     Public Shared Function DataToOra(ByVal dt As DateTime) As Integer
-        DataToOra = dt.DayOfYear * 24
+        DataToOra = (dt.DayOfYear - 1) * 24 + dt.Hour
     End Function
     '---------------------------------------------------------------------------
     ' funzione massimo e minimo valore di un vettore monodimensionale

@@ -160,7 +160,7 @@ Module modIO
             End Try
 
             If nrMulti > 0 Then
-                ReDim Preserve m(nrMulti)
+                ReDim Preserve m(Math.Max(nrMulti, UBound(m)))
                 m(nrMulti) = New ClsMateriale
             End If
             'La seguente istruzione serve nel caso in cui caricassi un file dove ho un solo record (nr non definito)
@@ -358,9 +358,12 @@ Module modIO
             cnn.ConnectionString = StringaConn(TipoConn.OleDb, nuFile)
             cnn.Open()
         End Try
-        ApriProg(cnn)
-        cnn.Close()
-        cnn.Dispose()
+        Try
+            ApriProg(cnn)
+        Finally
+            cnn.Close()
+            cnn.Dispose()
+        End Try
     End Sub
     Public Sub ApriProg(ByRef cnn As OleDb.OleDbConnection)
         Dim rst As OleDb.OleDbDataReader
@@ -676,14 +679,19 @@ Module modIO
             My.Computer.FileSystem.CopyFile(percorsoAppl & "\PROG\prog.ursa", tmp)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Salva", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Application.UseWaitCursor = False
+            Exit Sub
         End Try
 
         Dim cnn As New OleDb.OleDbConnection
         cnn.ConnectionString = StringaConn(TipoConn.OleDb, tmp)
         cnn.Open()
-        SalvaProg(cnn)
-        cnn.Close()
-        cnn.Dispose()
+        Try
+            SalvaProg(cnn)
+        Finally
+            cnn.Close()
+            cnn.Dispose()
+        End Try
         Try
             If My.Computer.FileSystem.FileExists(sFile) Then My.Computer.FileSystem.DeleteFile(sFile)
             My.Computer.FileSystem.CopyFile(tmp, sFile)

@@ -83,6 +83,27 @@ Public Class ArchivioTest
     End Sub
 
     ''' <summary>
+    ''' "Salva con nome" annullato lascia il file del progetto; senza il modello di progetto il
+    ''' salvataggio si ferma al suo messaggio, non scrive il file e toglie l'attesa.
+    ''' </summary>
+    <Fact>
+    Public Sub SalvaConNomeAnnullatoEModelloMancante()
+        sFile = Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "annullato.ursa")
+        File.Delete(sFile)
+        Dim frm As Form = Global.PridaVex.My.MyProject.Forms.FrmMainPan
+        ChiudiMessaggi(Sub() frm.GetType.GetMethod("MnuItemSalvaNome_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {frm, EventArgs.Empty}))
+        Assert.EndsWith("annullato.ursa", sFile)
+        Dim modello As String = Path.Combine(percorsoAppl, "PROG", "prog.ursa")
+        File.Move(modello, modello & ".x")
+        Try
+            Assert.Single(ChiudiMessaggi(Sub() modIO.Salva()))
+        Finally
+            File.Move(modello & ".x", modello)
+        End Try
+        Assert.False(File.Exists(sFile) Or Application.UseWaitCursor)
+    End Sub
+
+    ''' <summary>
     ''' Salva tutti gli elementi in archivio: la prima volta non chiede; la seconda chiede per ogni
     ''' struttura già presente e "Interrompi" ferma tutto, "Sovrascrivi tutti" non chiede più e
     ''' sovrascrive al loro posto, "Sovrascrivi" chiede di nuovo per la successiva.

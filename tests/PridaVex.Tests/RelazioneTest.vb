@@ -55,6 +55,7 @@ Public Class RelazioneTest
     <Fact>
     Public Sub RelazioneDelProgettoConLePartiScelte()
         Progetto({"MUR|10355|1|0.12"}, {"MUR|10355|1|0.12", "ISO|10351|3|0.06"})
+        prog.pareti(1).materiali(1).descrMulti = "Pannello"     ' l'ultimo strato con la descrizione di un gruppo
         Dim rel As FrmRtfRep = Relazione(0, 1, 3, 5, 8)
         Dim doc As Document = rel.view.Document
         Assert.Equal(3, doc.Sections.Count)

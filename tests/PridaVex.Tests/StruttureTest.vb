@@ -93,6 +93,17 @@ Public Class StruttureTest
         Assert.Equal(4, frm.grdStrati.RowCount)
         Assert.Equal({"243.00", "216.00", "2.952"}, {frm.grdRis.Rows(1).Cells(0).Value, frm.grdRis.Rows(2).Cells(0).Value, frm.grdRis.Rows(4).Cells(0).Value})
         Assert.NotNull(frm.picGraf.Image)
+        ' Il pannello del catalogo di due strati, chiesto due posizioni oltre l'ultimo strato, va in
+        ' fondo; cambiata poi la fonte senza sceglierne una riga, "Aggiungi" chiede il materiale.
+        frm.cboCat.SelectedIndex = frm.cboCat.Items.Cast(Of String).ToList.FindIndex(Function(x) x.StartsWith("ISO"))
+        frm.rbtDatoUrsa.Checked = True
+        frm.cboUrsa.SelectedIndex = 5
+        Gestore(frm, "GrdMat_CellClick", frm.grdMat, New DataGridViewCellEventArgs(0, 0))
+        frm.updNr.Value = 4
+        Gestore(frm, "BtnAgg_Click", frm.btnAgg, EventArgs.Empty)
+        frm.rbtDato10351.Checked = True
+        Assert.Single(ChiudiMessaggi(Sub() Gestore(frm, "BtnAgg_Click", frm.btnAgg, EventArgs.Empty)))
+        Assert.Equal({"INT", "MUR", "MR", "VAR"}, p.materiali.Select(Function(m) m.cat))
         frm.Dispose()
     End Sub
 

@@ -37,6 +37,9 @@ Public Class TempEstTest
         Assert.NotNull(frm.picTemp.Image)
         frm.rbtColScuro.Checked = True
         Assert.Equal("46.60", Tsup12())
+        ' tornando alla finestra, la tabella segue ancora il colore scelto
+        frm.GetType.GetMethod("frmTempest_Activated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {frm, EventArgs.Empty})
+        Assert.Equal("46.60", Tsup12())
         frm.chkIrr.Checked = True
         Assert.Equal("25.00", Tsup12())
         frm.chkIrr.Checked = False
