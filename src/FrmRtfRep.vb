@@ -407,15 +407,15 @@ Public Class FrmRtfRep
                         cont = cont + 1
                         cella = write.Cells(2 * cont - 1)
                         cella.Format.Alignment = ParagraphAlignment.Right
-                        If VAP.interfacce(i1).GC(m) <> 0 Then
-                            If VAP.interfacce(i1).GC(m) > 0 Then
+                        If VAP.interfacce(i1).Gc(m) <> 0 Then
+                            If VAP.interfacce(i1).Gc(m) > 0 Then
                                 cella.Shading.Color = Colors.LightYellow
                             Else
                                 cella.Shading.Color = Colors.LightCyan
                             End If
                         End If
                         ' Scaled by 1000 to match the g/m² header, so 0.0012 prints as 1.2.
-                        cella.AddParagraph((1000 * VAP.interfacce.Item(i1).GC(m)).ToString("0.0"))
+                        cella.AddParagraph((1000 * VAP.interfacce.Item(i1).Gc(m)).ToString("0.0"))
                         cella = write.Cells(2 * cont)
                         ' The 0.5 threshold is tested on the unscaled value, which is 500.0 as
                         ' printed.
@@ -454,14 +454,14 @@ Public Class FrmRtfRep
                             cont = cont + 1
                             cella = write.Cells(2 * cont - 1)
                             cella.Format.Alignment = ParagraphAlignment.Right
-                            If VAP.interfacce(i1).GC(m * 12) <> 0 Then
-                                If VAP.interfacce(i1).GC(m * 12) > 0 Then
+                            If VAP.interfacce(i1).Gc(m * 12) <> 0 Then
+                                If VAP.interfacce(i1).Gc(m * 12) > 0 Then
                                     cella.Shading.Color = Colors.LightYellow
                                 Else
                                     cella.Shading.Color = Colors.LightCyan
                                 End If
                             End If
-                            cella.AddParagraph((1000 * VAP.interfacce(i1).GC(m * 12)).ToString("0.0"))
+                            cella.AddParagraph((1000 * VAP.interfacce(i1).Gc(m * 12)).ToString("0.0"))
                             cella = write.Cells(2 * cont)
                             If VAP.interfacce.Item(i1).Ma(m * 12) > 0.5 Then
                                 cella.Shading.Color = Colors.Red
@@ -1050,8 +1050,8 @@ Public Class FrmRtfRep
         With write(1)
             ' For BsupE 2 or 3, the ground-contact transmittance for this orientation is checked
             ' instead of U.
-            If parete.bsupE = 2 Or parete.BsupE = 3 Then
-                x = parete.CondSup.Controterra(parete.Orient)
+            If parete.BsupE = 2 Or parete.BsupE = 3 Then
+                x = parete.CondSup.controTerra(parete.Orient)
             Else
                 x = parete.U
             End If
@@ -1150,7 +1150,7 @@ Public Class FrmRtfRep
 
         ' The summer check is written only for TipoProg 1, with Orient other than -1 and bsupE 4
         ' or more.
-        If prog.TipoProg = 1 AndAlso Not (parete.Orient = -1 Or parete.bsupE < 4) Then
+        If prog.TipoProg = 1 AndAlso Not (parete.Orient = -1 Or parete.BsupE < 4) Then
             'VERIFICA INERZIALE
             tab = sezione.AddTable()
             tab.AddColumn("6cm")
@@ -1609,12 +1609,12 @@ Public Class FrmRtfRep
         write(3).AddParagraph(parete.U.ToString("0.00"))
         write(4).AddParagraph("W/m²K")
 
-        If parete.bSupE = 2 Or parete.BsupE = 3 Then
+        If parete.BsupE = 2 Or parete.BsupE = 3 Then
             write = tab.AddRow
             write(0).MergeRight = 2
             write(0).AddParagraph("Trasmittanza struttura-terreno")
 
-            write(3).AddParagraph(parete.CondSup.Controterra(parete.Orient).ToString("0.00"))
+            write(3).AddParagraph(parete.CondSup.controTerra(parete.Orient).ToString("0.00"))
             write(4).AddParagraph("W/m²K")
         End If
 

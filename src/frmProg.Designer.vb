@@ -41,7 +41,7 @@ Partial Class frmProg
         '
         'Label9
         '
-        Me.Label9.AutoSize = true
+        Me.Label9.AutoSize = True
         Me.Label9.Location = New System.Drawing.Point(24, 78)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(94, 13)
@@ -57,7 +57,7 @@ Partial Class frmProg
         '
         'Label1
         '
-        Me.Label1.AutoSize = true
+        Me.Label1.AutoSize = True
         Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0,Byte))
         Me.Label1.Location = New System.Drawing.Point(25, 25)
         Me.Label1.Name = "Label1"
@@ -74,7 +74,7 @@ Partial Class frmProg
         '
         'Label2
         '
-        Me.Label2.AutoSize = true
+        Me.Label2.AutoSize = True
         Me.Label2.Location = New System.Drawing.Point(53, 120)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(65, 13)
@@ -90,7 +90,7 @@ Partial Class frmProg
         '
         'Label3
         '
-        Me.Label3.AutoSize = true
+        Me.Label3.AutoSize = True
         Me.Label3.Location = New System.Drawing.Point(73, 162)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(45, 13)
@@ -106,7 +106,7 @@ Partial Class frmProg
         '
         'Label4
         '
-        Me.Label4.AutoSize = true
+        Me.Label4.AutoSize = True
         Me.Label4.Location = New System.Drawing.Point(69, 204)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(49, 13)
@@ -122,7 +122,7 @@ Partial Class frmProg
         '
         'Label5
         '
-        Me.Label5.AutoSize = true
+        Me.Label5.AutoSize = True
         Me.Label5.Location = New System.Drawing.Point(384, 204)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(35, 13)
@@ -138,7 +138,7 @@ Partial Class frmProg
         '
         'Label6
         '
-        Me.Label6.AutoSize = true
+        Me.Label6.AutoSize = True
         Me.Label6.Location = New System.Drawing.Point(18, 246)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(100, 13)
@@ -148,7 +148,7 @@ Partial Class frmProg
         'txtComm
         '
         Me.txtComm.Location = New System.Drawing.Point(137, 285)
-        Me.txtComm.Multiline = true
+        Me.txtComm.Multiline = True
         Me.txtComm.Name = "txtComm"
         Me.txtComm.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.txtComm.Size = New System.Drawing.Size(482, 74)
@@ -156,7 +156,7 @@ Partial Class frmProg
         '
         'Label7
         '
-        Me.Label7.AutoSize = true
+        Me.Label7.AutoSize = True
         Me.Label7.Location = New System.Drawing.Point(61, 285)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(57, 13)
@@ -166,10 +166,10 @@ Partial Class frmProg
         'frmProg
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
-        Me.AutoScroll = true
+        Me.AutoScroll = True
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(1284, 1006)
-        Me.ControlBox = false
+        Me.ControlBox = False
         Me.Controls.Add(Me.txtComm)
         Me.Controls.Add(Me.Label7)
         Me.Controls.Add(Me.txtEsecut)
@@ -190,7 +190,7 @@ Partial Class frmProg
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Progetto"
         Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
-        Me.ResumeLayout(false)
+        Me.ResumeLayout(False)
         Me.PerformLayout
 
 End Sub

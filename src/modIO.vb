@@ -70,9 +70,9 @@ Module modIO
                 End If
             End Try
             ' The azienda update runs only for a non-empty company.
-            If .Azienda <> "" Then
+            If .azienda <> "" Then
                 Try
-                    ImpostaComando(cmd, "UPDATE materiali SET azienda=? WHERE ID=" & ID & " AND cat=?", .Azienda, mat.cat)
+                    ImpostaComando(cmd, "UPDATE materiali SET azienda=? WHERE ID=" & ID & " AND cat=?", .azienda, mat.cat)
                     cmd.ExecuteNonQuery()
                 Catch ex As Exception
                     ' The column may not exist in older files. It is added with default 'UTE',
@@ -82,7 +82,7 @@ Module modIO
                         cmd.ExecuteNonQuery()
                         ImpostaComando(cmd, "UPDATE materiali SET azienda='UTE' WHERE ID=" & ID & " AND cat=?", mat.cat)
                         cmd.ExecuteNonQuery()
-                        ImpostaComando(cmd, "UPDATE materiali SET azienda=? WHERE ID=" & ID & " AND cat=?", .Azienda, mat.cat)
+                        ImpostaComando(cmd, "UPDATE materiali SET azienda=? WHERE ID=" & ID & " AND cat=?", .azienda, mat.cat)
                         cmd.ExecuteNonQuery()
                     Catch ex1 As Exception
 
@@ -169,9 +169,9 @@ Module modIO
             m(nrMulti).cat = rst("cat").ToString
             m(nrMulti).descr = rst("descr").ToString
             'La seguente istruzione definisce una variabile di comodo, utilizzata durante il CREAMO.DLL
-            If nrMulti > 0 Then m(nrMulti).DescrMulti = m(0).descr
+            If nrMulti > 0 Then m(nrMulti).descrMulti = m(0).descr
             Try
-                m(nrMulti).Azienda = rst("azienda").ToString
+                m(nrMulti).azienda = rst("azienda").ToString
             Catch ex As Exception
             End Try
 
@@ -248,7 +248,7 @@ Module modIO
     ''' </returns>
     Public Function SalvaParArch(IDprog As Integer, bProg As Integer) As Integer
         Dim p As ClsParetePan
-        p = prog.Pareti(IDprog - 1)
+        p = prog.pareti(IDprog - 1)
         ' The wall is matched by description rather than ID. Wildcard characters in descr
         ' therefore match other walls too.
         Dim cmd As New OleDb.OleDbCommand("SELECT * FROM pareti WHERE descr LIKE '" & Trim(Apo2(p.descr)) & "'", connUte)
@@ -407,7 +407,7 @@ Module modIO
             .Alt = CInt(rst("alt"))
         End With
         Try
-            prog.tipoProg = CByte(rst("tipoProg"))
+            prog.TipoProg = CByte(rst("tipoProg"))
         Catch ex As Exception
         End Try
 
@@ -588,12 +588,12 @@ Module modIO
         End With
 
         Try
-            cmd.CommandText = "UPDATE prog SET tipoProg=" & prog.tipoProg
+            cmd.CommandText = "UPDATE prog SET tipoProg=" & prog.TipoProg
             cmd.ExecuteNonQuery()
         Catch ex As Exception
             cmd.CommandText = "ALTER TABLE prog ADD tipoProg TINYINT DEFAULT 1"
             cmd.ExecuteNonQuery()
-            cmd.CommandText = "UPDATE prog SET tipoProg=" & prog.tipoProg
+            cmd.CommandText = "UPDATE prog SET tipoProg=" & prog.TipoProg
             cmd.ExecuteNonQuery()
         End Try
         'condizioni interne
@@ -723,7 +723,7 @@ Module modIO
             .prbCalc.Visible = True
             .prbCalc.Maximum = prog.pareti.Count
             .lblIDpon.Visible = True
-            For i As Integer = 1 To prog.Pareti.Count
+            For i As Integer = 1 To prog.pareti.Count
                 .prbCalc.Value = i
                 bProg = SalvaParArch(i, bProg)
                 If bProg = -2 Then
