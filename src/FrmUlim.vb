@@ -63,8 +63,8 @@ Public Class FrmUlim
             ' These two boundary combinations use a fixed 0.8 in both rows instead of the zone
             ' tables.
             If (parete.BsupE = 0 And parete.BsupI = 0) Or (parete.BsupI = 1 And parete.BsupE = 4) Then
-                .Rows.Item(0).Cells.Item(0).Value = 0.8
-                .Rows.Item(1).Cells.Item(0).Value = 0.8
+                .Rows.Item(0).Cells.Item(0).Value = Usep
+                .Rows.Item(1).Cells.Item(0).Value = Usep
             Else
                 DefUrif(prog.clima.Zc, 0)
                 ' Orient 0, 1 or more (walls) and -1 select column 0, 1 and 2 of the table. Its
@@ -148,8 +148,8 @@ Public Class FrmUlim
             End If
 
             If (parete.BsupE = 0 And parete.BsupI = 0) Or (parete.BsupI = 1 And parete.BsupE = 4) Then
-                .Rows.Item(0).Cells.Item(0).Value = 0.8
-                .Rows.Item(1).Cells.Item(0).Value = 0.8
+                .Rows.Item(0).Cells.Item(0).Value = Usep
+                .Rows.Item(1).Cells.Item(0).Value = Usep
             Else
                 DefUlim(prog.clima.Zc, prog.clima.Regione, 0)
                 Select Case parete.Orient

@@ -10,7 +10,7 @@ Public Module ZenvozoRif
     Public Udetr(1, 2) As Double
 
     ' strutture di separazione fra unità immobiliari o verso ambienti non climatizzati
-    Private Const Usep As Double = 0.8
+    Public Const Usep As Double = 0.8
 
     ''' <summary>Periodi: dal 1° ottobre 2015, dal 1° gennaio 2019/2021. flag = 1: separazioni (0.8).</summary>
     Public Sub DefUrif(zc As String, flag As Integer)

@@ -57,7 +57,7 @@ Module modIO
         With mat
             Try
                 'in access create CONSTRAINT chiave PRIMARY KEY (ID, nr, cat),
-                ImpostaComando(cmd, "INSERT INTO materiali (ID,cat,descr,spess,rho,lambda,mu,C) VALUES (" & ID & ",?, ?," & VirgPunto(.Spess.ToString) & "," & VirgPunto(.Rho.ToString) & "," & VirgPunto(.Lambda.ToString) & "," & VirgPunto(.Mu.ToString) & "," & VirgPunto((.C / 4184).ToString) & ")", .cat, .descr)
+                ImpostaComando(cmd, "INSERT INTO materiali (ID,cat,descr,spess,rho,lambda,mu,C) VALUES (" & ID & ",?, ?," & VirgPunto(.Spess.ToString) & "," & VirgPunto(.Rho.ToString) & "," & VirgPunto(.Lambda.ToString) & "," & VirgPunto(.Mu.ToString) & "," & VirgPunto((.C / CalToJ).ToString) & ")", .cat, .descr)
                 cmd.ExecuteNonQuery()
             Catch ex As Exception
                 Dim msg As String = ex.Message
@@ -65,7 +65,7 @@ Module modIO
                 ' failure is ignored, and the updates below still run.
                 If msg Like "*no such table*" Then
                     CreaTabMateriali(cnn)
-                    ImpostaComando(cmd, "INSERT INTO materiali (ID,cat,descr,spess,rho,lambda,mu,C) VALUES (" & ID & ",?, ?," & VirgPunto(.Spess.ToString) & "," & VirgPunto(.Rho.ToString) & "," & VirgPunto(.Lambda.ToString) & "," & VirgPunto(.Mu.ToString) & "," & VirgPunto((.C / 4184).ToString) & ")", .cat, .descr)
+                    ImpostaComando(cmd, "INSERT INTO materiali (ID,cat,descr,spess,rho,lambda,mu,C) VALUES (" & ID & ",?, ?," & VirgPunto(.Spess.ToString) & "," & VirgPunto(.Rho.ToString) & "," & VirgPunto(.Lambda.ToString) & "," & VirgPunto(.Mu.ToString) & "," & VirgPunto((.C / CalToJ).ToString) & ")", .cat, .descr)
                     cmd.ExecuteNonQuery()
                 End If
             End Try
@@ -182,7 +182,7 @@ Module modIO
             End Try
             m(nrMulti).Rho = CDbl(rst("rho"))
             ' This reverses the division on save: a stored 0.25 becomes 1046.
-            m(nrMulti).C = CDbl(rst("C")) * 4184
+            m(nrMulti).C = CDbl(rst("C")) * CalToJ
             m(nrMulti).Mu = CDbl(rst("mu"))
             ' INA rows carry no lambda. Vent is taken from words in descr: 2, 1, or 0 when neither
             ' word appears.
