@@ -20,7 +20,7 @@ Public Class FrmAsciug
                 Dim mat As ClsMateriale = VAP.Parete.materiali(i - 1)
                 ' Item i-1 is layer materiali(i-1), so SelectedIndex + 1 is the 1-based layer
                 ' number used as indBagnato.
-                .Add(CStr(i) & " - " & mat.descr)
+                .Add(i & " - " & mat.descr)
             Next
         End With
         'elimino le colonne, se ci sono, della matrice delle condense accumulate tranne la prima che serve comunque
@@ -228,7 +228,7 @@ Public Class FrmAsciug
             lblTempo.Text = "Tempo di asciugatura maggiore di 10 anni"
             lblTempo.BackColor = Color.Red
         Else
-            lblTempo.Text = "Tempo di asciugatura: " & CStr(VAP.NrMesi) & " mesi"
+            lblTempo.Text = "Tempo di asciugatura: " & VAP.NrMesi & " mesi"
             lblTempo.BackColor = Color.LightGreen
         End If
         GrafCond()

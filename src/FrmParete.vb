@@ -477,7 +477,7 @@ Public Class FrmParete
                 .Rows(Index).Cells(9).Value = mat.SpEq.ToString("0.000")
             End If
             ' Diffusivity is shown in m²/Ms as the header states, e.g. 5E-07 → 0.500.
-            .Rows(Index).Cells(10).Value = (CDbl(mat.Diff) * 1000000).ToString("0.000")
+            .Rows(Index).Cells(10).Value = (mat.Diff * 1000000).ToString("0.000")
         End With
     End Sub
     ''' <summary>

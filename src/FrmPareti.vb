@@ -7,7 +7,6 @@ Public Class FrmPareti
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        Dim cmd As New OleDb.OleDbCommand
         Me.MdiParent = FrmMainPan
         Me.Size = FrmMainPan.MisuraInt
         ColFormUrsa(Me)

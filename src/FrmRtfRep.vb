@@ -1390,9 +1390,7 @@ Public Class FrmRtfRep
         sezione.Add(tab)
         sezione.AddParagraph()
 
-        Dim para As New Paragraph
-
-        para = sezione.AddParagraph("")
+        Dim para As Paragraph = sezione.AddParagraph("")
         para.AddLineBreak()
         para.AddLineBreak()
 

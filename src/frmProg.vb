@@ -1,6 +1,4 @@
-Imports System.Data.OleDb
 Imports System.Drawing
-Imports System.Windows.Forms.Button
 Imports System.Windows.Forms
 
 Public Class frmProg
@@ -9,7 +7,6 @@ Public Class frmProg
         ' Inizializzazione codice
         InitializeComponent()
         ' Aggiunto dopo la chiamata a InitializeComponent().
-        Dim command As New OleDbCommand()
         ' FrmMainPan must already exist when this form is created, because the constructor sets it
         ' as the MDI parent and takes its size from it.
         Me.MdiParent = FrmMainPan
