@@ -56,31 +56,31 @@ Public Class FrmRtfRep
         tab.Columns(0).Format.Font.Bold = True
 
         With prog.anagr
-            Dim write As Row = tab.AddRow()
-            write(0).AddParagraph("Committente")
-            write(1).AddParagraph(.committente)
+            Dim riga As Row = tab.AddRow()
+            riga(0).AddParagraph("Committente")
+            riga(1).AddParagraph(.committente)
 
-            write = tab.AddRow
-            write(0).AddParagraph("Indirizzo")
-            write(1).AddParagraph(.indirizzo)
+            riga = tab.AddRow
+            riga(0).AddParagraph("Indirizzo")
+            riga(1).AddParagraph(.indirizzo)
 
-            write = tab.AddRow
-            write(0).AddParagraph("Telefono")
-            write(1).AddParagraph(.telefono)
+            riga = tab.AddRow
+            riga(0).AddParagraph("Telefono")
+            riga(1).AddParagraph(.telefono)
 
-            write = tab.AddRow
-            write(0).AddParagraph("E-mail")
-            write(1).AddParagraph(.email)
+            riga = tab.AddRow
+            riga(0).AddParagraph("E-mail")
+            riga(1).AddParagraph(.email)
 
-            write = tab.AddRow
-            write(0).AddParagraph("Calcolo eseguito da")
-            write(1).AddParagraph(.esecutore)
+            riga = tab.AddRow
+            riga(0).AddParagraph("Calcolo eseguito da")
+            riga(1).AddParagraph(.esecutore)
 
-            write = tab.AddRow
+            riga = tab.AddRow
             ' Top alignment keeps the label level with the first line when the comment wraps.
-            write.VerticalAlignment = VerticalAlignment.Top
-            write(0).AddParagraph("Commento")
-            write(1).AddParagraph(.commento)
+            riga.VerticalAlignment = VerticalAlignment.Top
+            riga(0).AddParagraph("Commento")
+            riga(1).AddParagraph(.commento)
         End With
 
 
@@ -122,53 +122,53 @@ Public Class FrmRtfRep
         tab.Columns(6).Borders.Right.Width = 0
         tab.Columns(7).Borders.Left.Width = 0
 
-        Dim write As Row = tab.AddRow
-        write.Shading.Color = Colors.LightGray
-        write.Format.Alignment = ParagraphAlignment.Left
-        write.VerticalAlignment = VerticalAlignment.Center
+        Dim riga As Row = tab.AddRow
+        riga.Shading.Color = Colors.LightGray
+        riga.Format.Alignment = ParagraphAlignment.Left
+        riga.VerticalAlignment = VerticalAlignment.Center
 
-        write(1).AddParagraph("Descrizione")
-        write(2).AddParagraph("Trasmittanza stazionaria [W/m²K]")
-        write(3).AddParagraph("Trasmittanza periodica [W/m²K]")
-        write(4).MergeRight = 1
-        write(4).AddParagraph("Rischio muffa superficiale")
-        write(6).MergeRight = 1
-        write(6).AddParagraph("Rischio condensa interstiziale")
+        riga(1).AddParagraph("Descrizione")
+        riga(2).AddParagraph("Trasmittanza stazionaria [W/m²K]")
+        riga(3).AddParagraph("Trasmittanza periodica [W/m²K]")
+        riga(4).MergeRight = 1
+        riga(4).AddParagraph("Rischio muffa superficiale")
+        riga(6).MergeRight = 1
+        riga(6).AddParagraph("Rischio condensa interstiziale")
 
 
         Dim iw As Integer = 0
         For Each parete As ClsParetePan In prog.pareti
             iw = iw + 1
-            write = tab.AddRow
-            write.VerticalAlignment = VerticalAlignment.Center
+            riga = tab.AddRow
+            riga.VerticalAlignment = VerticalAlignment.Center
 
-            write(0).AddParagraph(iw.ToString)
+            riga(0).AddParagraph(iw.ToString)
 
             With parete
-                write(1).AddParagraph(.descr)
+                riga(1).AddParagraph(.descr)
 
-                write(2).AddParagraph(.U.ToString("0.000"))
-                write(3).AddParagraph(.Yie.ToString("0.000"))
+                riga(2).AddParagraph(.U.ToString("0.000"))
+                riga(3).AddParagraph(.Yie.ToString("0.000"))
 
 
                 If .BmuffaSup = 0 Then
-                    write(5).AddImage(percorsoAppl & "\Resources\verif.jpg")
+                    riga(5).AddImage(percorsoAppl & "\Resources\verif.jpg")
                 Else
-                    write(5).AddImage(percorsoAppl & "\Resources\Nverif.jpg")
+                    riga(5).AddImage(percorsoAppl & "\Resources\Nverif.jpg")
                 End If
 
                 ' A wall with BsupI = 0 and BsupE = 1 shows break.jpg instead of a condensation
                 ' result. bCond values other than 0, 1 and 2 leave the cell empty.
                 If .BsupI = 0 And .BsupE = 1 Then
-                    write(7).AddImage(percorsoAppl & "\Resources\break.jpg")
+                    riga(7).AddImage(percorsoAppl & "\Resources\break.jpg")
                 Else
                     Select Case .bCond
                         Case 0
-                            write(7).AddImage(percorsoAppl & "\Resources\verif.jpg")
+                            riga(7).AddImage(percorsoAppl & "\Resources\verif.jpg")
                         Case 1
-                            write(7).AddImage(percorsoAppl & "\Resources\TriangoloEscl.jpg")
+                            riga(7).AddImage(percorsoAppl & "\Resources\TriangoloEscl.jpg")
                         Case 2
-                            write(7).AddImage(percorsoAppl & "\Resources\Nverif.jpg")
+                            riga(7).AddImage(percorsoAppl & "\Resources\Nverif.jpg")
                     End Select
                 End If
 
@@ -351,10 +351,10 @@ Public Class FrmRtfRep
             Next
             tab.Columns(0).Format.Alignment = ParagraphAlignment.Left
 
-            Dim write As Row = tab.AddRow
-            write.Format.Alignment = ParagraphAlignment.Center
+            Dim riga As Row = tab.AddRow
+            riga.Format.Alignment = ParagraphAlignment.Center
 
-            write.Shading.Color = Colors.LightGray
+            riga.Shading.Color = Colors.LightGray
 
             Dim cont As Integer = 0
             ' ii keeps the first interface index of this table. indInterf runs on across tables,
@@ -371,30 +371,30 @@ Public Class FrmRtfRep
                 If VAP.interfacce.Item(indInterf).bCond Then
                     cont = cont + 1
 
-                    cella = write.Cells(2 * cont - 1)
+                    cella = riga.Cells(2 * cont - 1)
                     cella.MergeRight = 1
                     cella.AddParagraph("Interfaccia " & indInterf)
                 End If
             Loop
 
-            write = tab.AddRow
+            riga = tab.AddRow
 
-            write.Format.Alignment = ParagraphAlignment.Left
-            write.Shading.Color = Colors.LightGray
+            riga.Format.Alignment = ParagraphAlignment.Left
+            riga.Shading.Color = Colors.LightGray
 
-            cella = write.Cells(0)
+            cella = riga.Cells(0)
             cella.AddParagraph("Mese")
 
             For i = 1 To numInterfTab
-                cella = write.Cells(2 * i - 1)
+                cella = riga.Cells(2 * i - 1)
                 cella.AddParagraph("Condensa prodotta nel mese [g/m²]")
-                cella = write.Cells(2 * i)
+                cella = riga.Cells(2 * i)
                 cella.AddParagraph("Condensa accumulata [g/m²]")
             Next
 
             For m = 1 To 12
-                write = tab.AddRow
-                cella = write(0)
+                riga = tab.AddRow
+                cella = riga(0)
                 cella.Shading.Color = Colors.LightGray
                 ' Rows run from October to September. The label uses indMese, but GC and Ma are
                 ' read at the row position m, so index 1 of those arrays is shown against
@@ -405,7 +405,7 @@ Public Class FrmRtfRep
                 For i1 = ii To indInterf
                     If VAP.interfacce.Item(i1).bCond Then
                         cont = cont + 1
-                        cella = write.Cells(2 * cont - 1)
+                        cella = riga.Cells(2 * cont - 1)
                         cella.Format.Alignment = ParagraphAlignment.Right
                         If VAP.interfacce(i1).Gc(m) <> 0 Then
                             If VAP.interfacce(i1).Gc(m) > 0 Then
@@ -416,7 +416,7 @@ Public Class FrmRtfRep
                         End If
                         ' Scaled by 1000 to match the g/m² header, so 0.0012 prints as 1.2.
                         cella.AddParagraph((1000 * VAP.interfacce.Item(i1).Gc(m)).ToString("0.0"))
-                        cella = write.Cells(2 * cont)
+                        cella = riga.Cells(2 * cont)
                         ' The 0.5 threshold is tested on the unscaled value, which is 500.0 as
                         ' printed.
                         If VAP.interfacce.Item(i1).Ma(m) > 0.5 Then
@@ -444,15 +444,15 @@ Public Class FrmRtfRep
                     nanni = VAP.NrMesi \ 12
                 End If
                 For m = 2 To nanni
-                    write = tab.AddRow
-                    cella = write(0)
+                    riga = tab.AddRow
+                    cella = riga(0)
                     cella.Shading.Color = Colors.LightGray
                     cella.AddParagraph("settembre " & m)
                     cont = 0
                     For i1 = ii To indInterf
                         If VAP.interfacce.Item(i1).bCond Then
                             cont = cont + 1
-                            cella = write.Cells(2 * cont - 1)
+                            cella = riga.Cells(2 * cont - 1)
                             cella.Format.Alignment = ParagraphAlignment.Right
                             If VAP.interfacce(i1).Gc(m * 12) <> 0 Then
                                 If VAP.interfacce(i1).Gc(m * 12) > 0 Then
@@ -462,7 +462,7 @@ Public Class FrmRtfRep
                                 End If
                             End If
                             cella.AddParagraph((1000 * VAP.interfacce(i1).Gc(m * 12)).ToString("0.0"))
-                            cella = write.Cells(2 * cont)
+                            cella = riga.Cells(2 * cont)
                             If VAP.interfacce.Item(i1).Ma(m * 12) > 0.5 Then
                                 cella.Shading.Color = Colors.Red
                             ElseIf VAP.interfacce.Item(i1).Ma(m * 12) > 0 Then
@@ -484,7 +484,7 @@ Public Class FrmRtfRep
         sezione.AddParagraph("Verifica della condensa interstiziale", "Heading2")
         sezione.AddParagraph()
 
-        Dim sam As MigraDoc.DocumentObjectModel.Paragraph
+        Dim para As MigraDoc.DocumentObjectModel.Paragraph
         Dim percorsotemp As String = My.Computer.FileSystem.SpecialDirectories.Temp
 
         ' Charts follow the season: October to December first, then January to September, for the
@@ -496,11 +496,11 @@ Public Class FrmRtfRep
                 ' document is rendered or exported.
                 GrafGlaser(m, Nothing, VAP, percorsotemp & "\press" & m & "-" & ind & ".jpg", 500, 250)
 
-                sam = sezione.AddParagraph(UCase(Mese(m)))
-                sam.AddLineBreak()
-                sam.AddImage(percorsotemp & "\press" & m & "-" & ind & ".jpg")
-                sam.Format.Alignment = ParagraphAlignment.Center
-                sam.Format.Font.Bold = True
+                para = sezione.AddParagraph(UCase(Mese(m)))
+                para.AddLineBreak()
+                para.AddImage(percorsotemp & "\press" & m & "-" & ind & ".jpg")
+                para.Format.Alignment = ParagraphAlignment.Center
+                para.Format.Font.Bold = True
                 sezione.AddParagraph()
             End If
         Next
@@ -509,11 +509,11 @@ Public Class FrmRtfRep
             If VAP.Parete.bGrafMese(m) = 1 Then
                 GrafGlaser(m, Nothing, VAP, percorsotemp & "\press" & m & "-" & ind & ".jpg", 500, 250)
 
-                sam = sezione.AddParagraph(UCase(Mese(m)))
-                sam.AddLineBreak()
-                sam.AddImage(percorsotemp & "\press" & m & "-" & ind & ".jpg")
-                sam.Format.Alignment = ParagraphAlignment.Center
-                sam.Format.Font.Bold = True
+                para = sezione.AddParagraph(UCase(Mese(m)))
+                para.AddLineBreak()
+                para.AddImage(percorsotemp & "\press" & m & "-" & ind & ".jpg")
+                para.Format.Alignment = ParagraphAlignment.Center
+                para.Format.Font.Bold = True
                 sezione.AddParagraph()
             End If
         Next
@@ -530,9 +530,9 @@ Public Class FrmRtfRep
             GrafInterf(picInterf, VAP, 10, 10, 10, 20)
             SalvaImmagine(picInterf.Image, percorsotemp & "\interfacce" & ind & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
 
-            sam = sezione.AddParagraph
-            sam.Format.Alignment = ParagraphAlignment.Center
-            sam.AddImage(percorsotemp & "\interfacce" & ind & ".jpg")
+            para = sezione.AddParagraph
+            para.Format.Alignment = ParagraphAlignment.Center
+            para.AddImage(percorsotemp & "\interfacce" & ind & ".jpg")
             sezione.AddParagraph()
 
 
@@ -540,47 +540,47 @@ Public Class FrmRtfRep
 
             sezione.AddParagraph()
             GraficoCond(Nothing, VAP, percorsotemp & "\cond" & ind & ".jpg", 500, 250)
-            sam = sezione.AddParagraph
-            sam.Format.Alignment = ParagraphAlignment.Center
-            sam.AddImage(percorsotemp & "\cond" & ind & ".jpg")
+            para = sezione.AddParagraph
+            para.Format.Alignment = ParagraphAlignment.Center
+            para.AddImage(percorsotemp & "\cond" & ind & ".jpg")
             sezione.AddParagraph()
 
-            sam = sezione.AddParagraph
-            sam.Format.Alignment = ParagraphAlignment.Center
-            sam.Format.Font.Bold = True
+            para = sezione.AddParagraph
+            para.Format.Alignment = ParagraphAlignment.Center
+            para.Format.Font.Bold = True
 
             ' MaAnno False is checked first and fails whatever MaMax is. Only after that is MaMax
             ' compared with MaLim, strictly, so a value equal to the limit fails.
             If VAP.MaAnno = False Then
-                sam.Format.Shading.Color = Colors.Red
-                sam.Format.Font.Color = Colors.White
-                sam.AddText("Condensa non rievaporata nel corso dell'anno." & vbNewLine _
+                para.Format.Shading.Color = Colors.Red
+                para.Format.Font.Color = Colors.White
+                para.AddText("Condensa non rievaporata nel corso dell'anno." & vbNewLine _
                             & "Verifica non superata.")
             ElseIf VAP.MaMax < MaLim Then
-                sam.AddText("Condensa presente ma entro i limiti." & vbNewLine _
+                para.AddText("Condensa presente ma entro i limiti." & vbNewLine _
                             & "Verifica superata (secondo FAQ ministeriale 3.11 di dicembre 2018).")
             Else
-                sam.Format.Shading.Color = Colors.Red
-                sam.Format.Font.Color = Colors.White
-                sam.AddText("Condensa superiore al limite." & vbNewLine _
+                para.Format.Shading.Color = Colors.Red
+                para.Format.Font.Color = Colors.White
+                para.AddText("Condensa superiore al limite." & vbNewLine _
                             & "Verifica non superata.")
             End If
         Else
             sezione.AddParagraph()
-            sam = sezione.AddParagraph
-            sam.Format.Alignment = ParagraphAlignment.Center
-            sam.Format.Shading.Color = Colors.Green
-            sam.Format.Font.Color = Colors.White
-            sam.Format.Font.Bold = True
+            para = sezione.AddParagraph
+            para.Format.Alignment = ParagraphAlignment.Center
+            para.Format.Shading.Color = Colors.Green
+            para.Format.Font.Color = Colors.White
+            para.Format.Font.Bold = True
 
-            sam.AddText("Verifica superata")
+            para.AddText("Verifica superata")
         End If
 
     End Sub
     Private Sub ScriviAsciug(ByRef sezione As Section, ByRef VAP As ClsGlaser, ByVal ind As Integer)
 
         Dim percorsotemp As String = My.Computer.FileSystem.SpecialDirectories.Temp
-        Dim sam As MigraDoc.DocumentObjectModel.Paragraph
+        Dim para As MigraDoc.DocumentObjectModel.Paragraph
         'VERIFICA ASCIUGAMENTO SE RICHIESTO
         If VAP.Parete.indBagnato > 0 Then
 
@@ -605,21 +605,21 @@ Public Class FrmRtfRep
             FrmAsciug.GrafCond(VAP)
             ScriviTabCond(sezione, VAP, 1)
             SalvaImmagine(FrmAsciug.picCond.Image, percorsotemp & "\asciug" & ind & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
-            sam = sezione.AddParagraph()
-            sam.Format.Alignment = ParagraphAlignment.Center
-            sam.AddImage(percorsotemp & "\asciug" & ind & ".jpg")
+            para = sezione.AddParagraph()
+            para.Format.Alignment = ParagraphAlignment.Center
+            para.AddImage(percorsotemp & "\asciug" & ind & ".jpg")
             sezione.AddParagraph()
 
-            sam = sezione.AddParagraph()
-            sam.Format.Alignment = ParagraphAlignment.Center
-            sam.Format.Font.Bold = True
-            sam.Format.Font.Color = Colors.White
+            para = sezione.AddParagraph()
+            para.Format.Alignment = ParagraphAlignment.Center
+            para.Format.Font.Bold = True
+            para.Format.Font.Color = Colors.White
             If VAP.NrMesi = 0 Then
-                sam.Format.Shading.Color = Colors.Red
-                sam.AddText("Tempo di asciugatura maggiore di 10 anni")
+                para.Format.Shading.Color = Colors.Red
+                para.AddText("Tempo di asciugatura maggiore di 10 anni")
             Else
-                sam.Format.Shading.Color = Colors.Green
-                sam.AddText("Tempo di asciugatura: " & VAP.NrMesi & " mesi")
+                para.Format.Shading.Color = Colors.Green
+                para.AddText("Tempo di asciugatura: " & VAP.NrMesi & " mesi")
             End If
 
 
@@ -639,78 +639,78 @@ Public Class FrmRtfRep
 
         tab.Columns(0).Shading.Color = Colors.LightGray
 
-        Dim write As Row = tab.AddRow
-        write.Shading.Color = Colors.LightGray
-        write.VerticalAlignment = VerticalAlignment.Center
-        write(0).AddParagraph("Mese")
-        write(1).AddParagraph("Temperatura esterna [°C]")
-        write(2).AddParagraph("Pressione esterna [Pa]")
-        write(3).AddParagraph("Umidità relativa esterna [%]")
-        write(4).AddParagraph("Temperatura interna [°C]")
-        write(5).AddParagraph("Pressione interna [Pa]")
-        write(6).AddParagraph("Umidità relativa interna [%]")
+        Dim riga As Row = tab.AddRow
+        riga.Shading.Color = Colors.LightGray
+        riga.VerticalAlignment = VerticalAlignment.Center
+        riga(0).AddParagraph("Mese")
+        riga(1).AddParagraph("Temperatura esterna [°C]")
+        riga(2).AddParagraph("Pressione esterna [Pa]")
+        riga(3).AddParagraph("Umidità relativa esterna [%]")
+        riga(4).AddParagraph("Temperatura interna [°C]")
+        riga(5).AddParagraph("Pressione interna [Pa]")
+        riga(6).AddParagraph("Umidità relativa interna [%]")
 
         ' October to December come first (array indices 10 to 12), then January to September, so
         ' the table follows the season.
         For m = 1 To 3
-            write = tab.AddRow
-            Dim cella As Cell = write(0)
+            riga = tab.AddRow
+            Dim cella As Cell = riga(0)
             cella.Shading.Color = Colors.LightGray
             cella.AddParagraph(Mese(m + 9))
 
-            cella = write(1)
+            cella = riga(1)
             cella.Format.Alignment = ParagraphAlignment.Right
             cella.AddParagraph(par.CondSup.Te(m + 9).ToString("0.0"))
 
-            cella = write(2)
+            cella = riga(2)
             cella.Format.Alignment = ParagraphAlignment.Right
             cella.AddParagraph(par.CondSup.Pe(m + 9).ToString("0"))
 
-            cella = write(3)
+            cella = riga(3)
             cella.Format.Alignment = ParagraphAlignment.Right
             ' Relative humidity is stored as a fraction, so 0.65 prints as 65.0.
             cella.AddParagraph((100 * par.CondSup.URe(m + 9)).ToString("0.0"))
 
-            cella = write(4)
+            cella = riga(4)
             cella.Format.Alignment = ParagraphAlignment.Right
             cella.AddParagraph(par.CondSup.Ti(m + 9).ToString("0.0"))
 
-            cella = write(5)
+            cella = riga(5)
             cella.Format.Alignment = ParagraphAlignment.Right
             cella.AddParagraph(par.CondSup.Pi(m + 9).ToString("0"))
 
-            cella = write(6)
+            cella = riga(6)
             cella.Format.Alignment = ParagraphAlignment.Right
             cella.AddParagraph((100 * par.CondSup.URi(m + 9)).ToString("0.0"))
         Next
 
         For m = 4 To 12
-            write = tab.AddRow
-            Dim cella As Cell = write(0)
+            riga = tab.AddRow
+            Dim cella As Cell = riga(0)
             cella.Shading.Color = Colors.LightGray
             cella.AddParagraph(Mese(m - 3))
 
-            cella = write(1)
+            cella = riga(1)
             cella.Format.Alignment = ParagraphAlignment.Right
             cella.AddParagraph(par.CondSup.Te(m - 3).ToString("0.0"))
 
-            cella = write(2)
+            cella = riga(2)
             cella.Format.Alignment = ParagraphAlignment.Right
             cella.AddParagraph(par.CondSup.Pe(m - 3).ToString("0"))
 
-            cella = write(3)
+            cella = riga(3)
             cella.Format.Alignment = ParagraphAlignment.Right
             cella.AddParagraph((100 * par.CondSup.URe(m - 3)).ToString("0.0"))
 
-            cella = write(4)
+            cella = riga(4)
             cella.Format.Alignment = ParagraphAlignment.Right
             cella.AddParagraph(par.CondSup.Ti(m - 3).ToString("0.0"))
 
-            cella = write(5)
+            cella = riga(5)
             cella.Format.Alignment = ParagraphAlignment.Right
             cella.AddParagraph(par.CondSup.Pi(m - 3).ToString("0"))
 
-            cella = write(6)
+            cella = riga(6)
             cella.Format.Alignment = ParagraphAlignment.Right
             cella.AddParagraph((100 * par.CondSup.URi(m - 3)).ToString("0.0"))
 
@@ -732,83 +732,83 @@ Public Class FrmRtfRep
             tab.AddColumn("2.5cm")
         Next
 
-        Dim write As Row = tab.AddRow
-        write.Shading.Color = Colors.LightGray
-        write.Format.Alignment = ParagraphAlignment.Center
-        write(1).MergeRight = 1
-        write(1).AddParagraph("Rischio condensa")
-        write(3).MergeRight = 1
-        write(3).AddParagraph("Rischio formazione muffe")
+        Dim riga As Row = tab.AddRow
+        riga.Shading.Color = Colors.LightGray
+        riga.Format.Alignment = ParagraphAlignment.Center
+        riga(1).MergeRight = 1
+        riga(1).AddParagraph("Rischio condensa")
+        riga(3).MergeRight = 1
+        riga(3).AddParagraph("Rischio formazione muffe")
 
-        write = tab.AddRow
-        write.Shading.Color = Colors.LightGray
-        write.VerticalAlignment = VerticalAlignment.Center
-        write(0).AddParagraph("Mese")
-        write(1).AddParagraph("Temperatura minima superficiale [°C]")
-        write(2).AddParagraph("Fattore di temperatura")
-        write(3).AddParagraph("Temperatura minima superficiale [°C]")
-        write(4).AddParagraph("Fattore di temperatura")
+        riga = tab.AddRow
+        riga.Shading.Color = Colors.LightGray
+        riga.VerticalAlignment = VerticalAlignment.Center
+        riga(0).AddParagraph("Mese")
+        riga(1).AddParagraph("Temperatura minima superficiale [°C]")
+        riga(2).AddParagraph("Fattore di temperatura")
+        riga(3).AddParagraph("Temperatura minima superficiale [°C]")
+        riga(4).AddParagraph("Fattore di temperatura")
 
         ' Only months with heating (risc > 0) are listed, October to December and then January to
         ' April. The critical months are highlighted.
         For m = 1 To 3
             If prog.clima.risc(m + 9) > 0 Then
-                write = tab.AddRow
-                write(0).Shading.Color = Colors.LightGray
+                riga = tab.AddRow
+                riga(0).Shading.Color = Colors.LightGray
 
                 If m + 9 = par.CondSup.IndMese100 Then
-                    write(1).Shading.Color = Colors.LightYellow
-                    write(2).Shading.Color = Colors.LightYellow
+                    riga(1).Shading.Color = Colors.LightYellow
+                    riga(2).Shading.Color = Colors.LightYellow
                 End If
 
                 If m + 9 = par.CondSup.IndMese80 Then
-                    write(3).Shading.Color = Colors.LightYellow
-                    write(4).Shading.Color = Colors.LightYellow
+                    riga(3).Shading.Color = Colors.LightYellow
+                    riga(4).Shading.Color = Colors.LightYellow
                 End If
 
-                write(0).AddParagraph(Mese(m + 9))
+                riga(0).AddParagraph(Mese(m + 9))
 
-                write(1).Format.Alignment = ParagraphAlignment.Right
-                write(1).AddParagraph(par.CondSup.TsupMin100(m + 9).ToString("0.0"))
+                riga(1).Format.Alignment = ParagraphAlignment.Right
+                riga(1).AddParagraph(par.CondSup.TsupMin100(m + 9).ToString("0.0"))
 
-                write(2).Format.Alignment = ParagraphAlignment.Right
-                write(2).AddParagraph(par.CondSup.FattTemp100(m + 9).ToString("0.000"))
+                riga(2).Format.Alignment = ParagraphAlignment.Right
+                riga(2).AddParagraph(par.CondSup.FattTemp100(m + 9).ToString("0.000"))
 
-                write(3).Format.Alignment = ParagraphAlignment.Right
-                write(3).AddParagraph(par.CondSup.TsupMin80(m + 9).ToString("0.0"))
+                riga(3).Format.Alignment = ParagraphAlignment.Right
+                riga(3).AddParagraph(par.CondSup.TsupMin80(m + 9).ToString("0.0"))
 
-                write(4).Format.Alignment = ParagraphAlignment.Right
-                write(4).AddParagraph(par.CondSup.FattTemp80(m + 9).ToString("0.000"))
+                riga(4).Format.Alignment = ParagraphAlignment.Right
+                riga(4).AddParagraph(par.CondSup.FattTemp80(m + 9).ToString("0.000"))
             End If
         Next
 
         For m = 4 To 7
             If prog.clima.risc(m - 3) > 0 Then
-                write = tab.AddRow
-                write(0).Shading.Color = Colors.LightGray
+                riga = tab.AddRow
+                riga(0).Shading.Color = Colors.LightGray
 
                 If m - 3 = par.CondSup.IndMese100 Then
-                    write(1).Shading.Color = Colors.LightYellow
-                    write(2).Shading.Color = Colors.LightYellow
+                    riga(1).Shading.Color = Colors.LightYellow
+                    riga(2).Shading.Color = Colors.LightYellow
                 End If
                 If m - 3 = par.CondSup.IndMese80 Then
-                    write(3).Shading.Color = Colors.LightYellow
-                    write(4).Shading.Color = Colors.LightYellow
+                    riga(3).Shading.Color = Colors.LightYellow
+                    riga(4).Shading.Color = Colors.LightYellow
                 End If
 
-                write(0).AddParagraph(Mese(m - 3))
+                riga(0).AddParagraph(Mese(m - 3))
 
-                write(1).Format.Alignment = ParagraphAlignment.Right
-                write(1).AddParagraph(par.CondSup.TsupMin100(m - 3).ToString("0.0"))
+                riga(1).Format.Alignment = ParagraphAlignment.Right
+                riga(1).AddParagraph(par.CondSup.TsupMin100(m - 3).ToString("0.0"))
 
-                write(2).Format.Alignment = ParagraphAlignment.Right
-                write(2).AddParagraph(par.CondSup.FattTemp100(m - 3).ToString("0.000"))
+                riga(2).Format.Alignment = ParagraphAlignment.Right
+                riga(2).AddParagraph(par.CondSup.FattTemp100(m - 3).ToString("0.000"))
 
-                write(3).Format.Alignment = ParagraphAlignment.Right
-                write(3).AddParagraph(par.CondSup.TsupMin80(m - 3).ToString("0.0"))
+                riga(3).Format.Alignment = ParagraphAlignment.Right
+                riga(3).AddParagraph(par.CondSup.TsupMin80(m - 3).ToString("0.0"))
 
-                write(4).Format.Alignment = ParagraphAlignment.Right
-                write(4).AddParagraph(par.CondSup.FattTemp80(m - 3).ToString("0.000"))
+                riga(4).Format.Alignment = ParagraphAlignment.Right
+                riga(4).AddParagraph(par.CondSup.FattTemp80(m - 3).ToString("0.000"))
             End If
         Next
 
@@ -820,63 +820,63 @@ Public Class FrmRtfRep
         tab.AddColumn("3.75cm")
         tab.Columns(0).Format.Alignment = ParagraphAlignment.Left
 
-        write = tab.AddRow
-        write.Format.Font.Bold = True
-        write(1).AddParagraph("Rischio condensa")
-        write(2).AddParagraph("Rischio formazione muffe")
+        riga = tab.AddRow
+        riga.Format.Font.Bold = True
+        riga(1).AddParagraph("Rischio condensa")
+        riga(2).AddParagraph("Rischio formazione muffe")
 
-        write = tab.AddRow
-        write.Format.Font.Bold = True
-        write(0).AddParagraph("Mese critico")
+        riga = tab.AddRow
+        riga.Format.Font.Bold = True
+        riga(0).AddParagraph("Mese critico")
         ' An index of 0 means there is no critical month and leaves the cell blank.
         If par.CondSup.IndMese100 > 0 Then
-            write(1).AddParagraph(Mese(par.CondSup.IndMese100))
+            riga(1).AddParagraph(Mese(par.CondSup.IndMese100))
         End If
         If par.CondSup.IndMese80 > 0 Then
-            write(2).AddParagraph(Mese(par.CondSup.IndMese80))
+            riga(2).AddParagraph(Mese(par.CondSup.IndMese80))
         End If
 
-        write = tab.AddRow
-        write.Format.Font.Bold = True
-        write(0).AddParagraph("Fattore di temperatura")
-        write(1).AddParagraph(par.CondSup.FrsiMax100.ToString("0.000"))
-        write(2).AddParagraph(par.CondSup.FrsiMax80.ToString("0.000"))
+        riga = tab.AddRow
+        riga.Format.Font.Bold = True
+        riga(0).AddParagraph("Fattore di temperatura")
+        riga(1).AddParagraph(par.CondSup.FrsiMax100.ToString("0.000"))
+        riga(2).AddParagraph(par.CondSup.FrsiMax80.ToString("0.000"))
 
-        write = tab.AddRow
-        write.VerticalAlignment = VerticalAlignment.Center
-        write.Format.Font.Bold = True
-        write(0).AddParagraph("Resistenza minima accettabile")
+        riga = tab.AddRow
+        riga.VerticalAlignment = VerticalAlignment.Center
+        riga.Format.Font.Bold = True
+        riga(0).AddParagraph("Resistenza minima accettabile")
         ' A minimum resistance of zero or less prints as ---.
         If par.CondSup.ResMin100 > 0 Then
-            write(1).AddParagraph(par.CondSup.ResMin100.ToString("0.00") & " m²K/W")
+            riga(1).AddParagraph(par.CondSup.ResMin100.ToString("0.00") & " m²K/W")
         Else
-            write(1).AddParagraph("---")
+            riga(1).AddParagraph("---")
         End If
         If par.CondSup.ResMin80 > 0 Then
-            write(2).AddParagraph(par.CondSup.ResMin80.ToString("0.00") & " m²K/W")
+            riga(2).AddParagraph(par.CondSup.ResMin80.ToString("0.00") & " m²K/W")
         Else
-            write(2).AddParagraph("---")
+            riga(2).AddParagraph("---")
         End If
 
-        write = tab.AddRow
-        write.Format.Font.Bold = True
-        write(0).AddParagraph("Resistenza dell'elemento")
-        write(1).MergeRight = 1
-        write(1).Format.Alignment = ParagraphAlignment.Center
-        write(1).AddParagraph((1 / par.U).ToString("0.00") & " m²K/W")
+        riga = tab.AddRow
+        riga.Format.Font.Bold = True
+        riga(0).AddParagraph("Resistenza dell'elemento")
+        riga(1).MergeRight = 1
+        riga(1).Format.Alignment = ParagraphAlignment.Center
+        riga(1).AddParagraph((1 / par.U).ToString("0.00") & " m²K/W")
 
-        write = tab.AddRow
-        write(1).Format.Font.Bold = True
-        write(2).Format.Font.Bold = True
-        write(2).Format.Font.Color = Colors.White
+        riga = tab.AddRow
+        riga(1).Format.Font.Bold = True
+        riga(2).Format.Font.Bold = True
+        riga(2).Format.Font.Color = Colors.White
         ' The check fails when the mould-risk minimum resistance exceeds the element's resistance
         ' 1/U, or is negative. Example: U = 0.5 gives 2.00 m²K/W, so ResMin80 = 2.1 fails.
         If par.CondSup.ResMin80 > 1 / par.U Or par.CondSup.ResMin80 < 0 Then
-            write(2).Format.Shading.Color = Colors.Red
-            write(2).AddParagraph("Verifica non superata")
+            riga(2).Format.Shading.Color = Colors.Red
+            riga(2).AddParagraph("Verifica non superata")
         Else
-            write(2).Format.Shading.Color = Colors.Green
-            write(2).AddParagraph("Verifica superata")
+            riga(2).Format.Shading.Color = Colors.Green
+            riga(2).AddParagraph("Verifica superata")
         End If
 
 
@@ -892,17 +892,17 @@ Public Class FrmRtfRep
         tab.AddColumn("6cm")
         tab.AddColumn("4cm")
 
-        Dim write As Row = tab.AddRow
-        write(0).AddParagraph("Attenuazione")
-        write(1).AddParagraph(te.Fa.ToString("0.00"))
+        Dim riga As Row = tab.AddRow
+        riga(0).AddParagraph("Attenuazione")
+        riga(1).AddParagraph(te.Fa.ToString("0.00"))
 
-        write = tab.AddRow
-        write(0).AddParagraph("Sfasamento")
+        riga = tab.AddRow
+        riga(0).AddParagraph("Sfasamento")
         ' Phi is in hours, so 9.75 prints as 9h 45'.
-        write(1).AddParagraph(Fix(te.Phi) & "h " & (60 * (te.Phi - Fix(te.Phi))).ToString("0") & "'")
+        riga(1).AddParagraph(Fix(te.Phi) & "h " & (60 * (te.Phi - Fix(te.Phi))).ToString("0") & "'")
 
-        write = tab.AddRow
-        write(0).AddParagraph("Orientamento")
+        riga = tab.AddRow
+        riga(0).AddParagraph("Orientamento")
         Dim stringa As String = ""
         ' Orient codes run from 0 to 8. Any other value leaves the cell empty.
         Select Case te.Orient
@@ -925,49 +925,49 @@ Public Class FrmRtfRep
             Case 8
                 stringa = "Sud-Ovest"
         End Select
-        write(1).AddParagraph(stringa)
+        riga(1).AddParagraph(stringa)
 
-        write = tab.AddRow
-        write(0).AddParagraph("Fattore di assorbimento solare")
-        write(1).AddParagraph(te.Alpha.ToString)
+        riga = tab.AddRow
+        riga(0).AddParagraph("Fattore di assorbimento solare")
+        riga(1).AddParagraph(te.Alpha.ToString)
 
         sezione.AddParagraph()
 
         tab = sezione.AddTable
         tab.AddColumn("11cm")
         tab.AddColumn("4cm")
-        write = tab.AddRow
-        write.Height = "1.5cm"
+        riga = tab.AddRow
+        riga.Height = "1.5cm"
         ' The chart spans all four rows. The three 1.5 cm cells beside it form a legend, with
         ' bottom borders drawn in black, red and green.
-        write(0).MergeDown = 3
+        riga(0).MergeDown = 3
         Dim percorsotemp As String = My.Computer.FileSystem.SpecialDirectories.Temp
 
         Dim nomefile As String = percorsotemp & "\te" & ind & ".jpg"
         GraficoTE(Nothing, te, nomefile, 400, 250)
-        write(0).AddImage(nomefile)
-        write(1).VerticalAlignment = VerticalAlignment.Bottom
-        write(1).AddParagraph("Temperatura dell'aria esterna")
-        write(1).Borders.Bottom.Width = 2
-        write(1).Borders.Bottom.Color = Colors.Black
+        riga(0).AddImage(nomefile)
+        riga(1).VerticalAlignment = VerticalAlignment.Bottom
+        riga(1).AddParagraph("Temperatura dell'aria esterna")
+        riga(1).Borders.Bottom.Width = 2
+        riga(1).Borders.Bottom.Color = Colors.Black
 
-        write = tab.AddRow
-        write.Height = "1.5cm"
-        write(1).VerticalAlignment = VerticalAlignment.Bottom
-        write(1).AddParagraph("Temperatura superficiale esterna")
-        write(1).Borders.Bottom.Width = 2
-        write(1).Borders.Bottom.Color = Colors.Red
+        riga = tab.AddRow
+        riga.Height = "1.5cm"
+        riga(1).VerticalAlignment = VerticalAlignment.Bottom
+        riga(1).AddParagraph("Temperatura superficiale esterna")
+        riga(1).Borders.Bottom.Width = 2
+        riga(1).Borders.Bottom.Color = Colors.Red
 
 
-        write = tab.AddRow
-        write.Height = "1.5cm"
-        write(1).VerticalAlignment = VerticalAlignment.Bottom
-        write(1).AddParagraph("Temperatura attenuata")
-        write(1).Borders.Bottom.Width = 2
-        write(1).Borders.Bottom.Color = Colors.Green
+        riga = tab.AddRow
+        riga.Height = "1.5cm"
+        riga(1).VerticalAlignment = VerticalAlignment.Bottom
+        riga(1).AddParagraph("Temperatura attenuata")
+        riga(1).Borders.Bottom.Width = 2
+        riga(1).Borders.Bottom.Color = Colors.Green
 
-        write = tab.AddRow
-        write.Height = "2cm"
+        riga = tab.AddRow
+        riga.Height = "2cm"
 
     End Sub
     Private Sub ScriviTrasm(ByRef sezione As Section, ByRef parete As ClsParetePan)
@@ -996,35 +996,35 @@ Public Class FrmRtfRep
         tab.AddColumn("10cm")
 
 
-        Dim write As Row = tab.AddRow
-        With write.Cells(0)
+        Dim riga As Row = tab.AddRow
+        With riga.Cells(0)
             .Format.Font.Bold = True
             .AddParagraph("Provincia")
         End With
-        write(1).AddParagraph(prog.clima.Prov)
+        riga(1).AddParagraph(prog.clima.Prov)
 
         If prog.clima.Comune <> "" Then
-            write = tab.AddRow
-            With write.Cells(0)
+            riga = tab.AddRow
+            With riga.Cells(0)
                 .Format.Font.Bold = True
                 .AddParagraph("Comune")
             End With
-            write(1).AddParagraph(prog.clima.Comune)
+            riga(1).AddParagraph(prog.clima.Comune)
         End If
 
-        write = tab.AddRow
-        With write.Cells(0)
+        riga = tab.AddRow
+        With riga.Cells(0)
             .Format.Font.Bold = True
             .AddParagraph("Gradi giorno")
         End With
-        write(1).AddParagraph(prog.clima.GG.ToString)
+        riga(1).AddParagraph(prog.clima.GG.ToString)
 
-        write = tab.AddRow
-        With write.Cells(0)
+        riga = tab.AddRow
+        With riga.Cells(0)
             .Format.Font.Bold = True
             .AddParagraph("Zona")
         End With
-        write(1).AddParagraph(prog.clima.Zc)
+        riga(1).AddParagraph(prog.clima.Zc)
         sezione.AddParagraph()
 
 
@@ -1033,21 +1033,21 @@ Public Class FrmRtfRep
         tab.AddColumn("2.5cm")
         tab.AddColumn("6.5cm")
 
-        write = tab.AddRow
-        With write(0)
+        riga = tab.AddRow
+        With riga(0)
             .MergeRight = 1
             .Format.Font.Bold = True
             .AddParagraph("Verifica invernale")
         End With
 
-        write = tab.AddRow
-        write.VerticalAlignment = VerticalAlignment.Center
-        With write(0)
+        riga = tab.AddRow
+        riga.VerticalAlignment = VerticalAlignment.Center
+        With riga(0)
             .AddParagraph("Trasmittanza")
         End With
 
         Dim x As Double
-        With write(1)
+        With riga(1)
             ' For BsupE 2 or 3, the ground-contact transmittance for this orientation is checked
             ' instead of U.
             If parete.BsupE = 2 Or parete.BsupE = 3 Then
@@ -1090,26 +1090,26 @@ Public Class FrmRtfRep
         ' TipoProg 1 shows the reference value only. Above 1, the minimum-requirement check is
         ' added, and 3 also adds the deduction check.
         If prog.TipoProg = 1 Then
-            write = tab.AddRow
-            write.VerticalAlignment = VerticalAlignment.Center
-            With write(0)
+            riga = tab.AddRow
+            riga.VerticalAlignment = VerticalAlignment.Center
+            With riga(0)
                 .AddParagraph("Trasmittanza di riferimento")
             End With
-            With write(1)
+            With riga(1)
                 .AddParagraph(U1.ToString("0.00") & " W/m²K")
             End With
         End If
 
         If prog.TipoProg > 1 Then
-            write = tab.AddRow
-            write.VerticalAlignment = VerticalAlignment.Center
-            With write(0)
+            riga = tab.AddRow
+            riga.VerticalAlignment = VerticalAlignment.Center
+            With riga(0)
                 .AddParagraph("Trasmittanza limite requisiti minimi")
             End With
-            With write(1)
+            With riga(1)
                 .AddParagraph(U2.ToString("0.00") & " W/m²K")
             End With
-            With write(2)
+            With riga(2)
                 .Format.Font.Bold = True
                 .Format.Font.Color = Colors.White
                 ' The comparison is strict, so a value equal to the limit fails.
@@ -1124,15 +1124,15 @@ Public Class FrmRtfRep
         End If
 
         If prog.TipoProg = 3 Then
-            write = tab.AddRow
-            write.VerticalAlignment = VerticalAlignment.Center
-            With write(0)
+            riga = tab.AddRow
+            riga.VerticalAlignment = VerticalAlignment.Center
+            With riga(0)
                 .AddParagraph("Trasmittanza limite per accedere alle detrazioni")
             End With
-            With write(1)
+            With riga(1)
                 .AddParagraph(U3.ToString("0.00") & " W/m²K")
             End With
-            With write(2)
+            With riga(2)
                 .Format.Font.Bold = True
                 .Format.Font.Color = Colors.White
                 If x < U3 Then
@@ -1157,37 +1157,37 @@ Public Class FrmRtfRep
             tab.AddColumn("4.5cm")
             tab.AddColumn("6.5cm")
 
-            write = tab.AddRow
-            With write(0)
+            riga = tab.AddRow
+            With riga(0)
                 .MergeRight = 1
                 .Format.Font.Bold = True
                 .AddParagraph("Verifica estiva")
             End With
 
-            write = tab.AddRow
-            write.VerticalAlignment = VerticalAlignment.Center
+            riga = tab.AddRow
+            riga.VerticalAlignment = VerticalAlignment.Center
 
-            With write(0)
+            With riga(0)
                 .AddParagraph("Irradianza media del mese di massima insolazione")
             End With
 
             ' A value of exactly 290 takes the branch where the check is required.
             If prog.clima.Ims < 290 Then
-                With write(1)
+                With riga(1)
                     .AddParagraph(prog.clima.Ims.ToString("0.0") & " W/m² < 290 W/m²")
                 End With
 
-                With write(2)
+                With riga(2)
                     .Shading.Color = Colors.LightGray
                     .Format.Font.Bold = True
                     .AddParagraph("Verifica inerziale non richiesta")
                 End With
             Else
 
-                With write(1)
+                With riga(1)
                     .AddParagraph(prog.clima.Ims.ToString("0.0") & " W/m² > 290 W/m²")
                 End With
-                With write(2)
+                With riga(2)
                     .Format.Font.Italic = True
                     .Format.Font.Bold = True
                     .AddParagraph("Verifica inerziale richiesta")
@@ -1197,50 +1197,50 @@ Public Class FrmRtfRep
                 ' ScriviTempest). Such walls need Yie below 0.10 when their mass is 230 kg/m² or
                 ' less. Horizontal elements always need Yie below 0.18.
                 If parete.Orient > 0 Then
-                    write = tab.AddRow
-                    write.VerticalAlignment = VerticalAlignment.Center
-                    With write(0)
+                    riga = tab.AddRow
+                    riga.VerticalAlignment = VerticalAlignment.Center
+                    With riga(0)
                         .AddParagraph("Massa superficiale esclusi intonaci")
                     End With
                     If parete.MassaSupInt > 230 Then
 
-                        With write(1)
+                        With riga(1)
                             .AddParagraph(parete.MassaSupInt.ToString("0.0") & " kg/m² > 230 kg/m²")
                         End With
-                        With write(2)
+                        With riga(2)
                             .Shading.Color = Colors.LightGray
                             .Format.Font.Bold = True
                             .AddParagraph("Verifica trasmittanza periodica non richiesta")
                         End With
                     Else
-                        With write(1)
+                        With riga(1)
                             .AddParagraph(parete.MassaSupInt.ToString("0.0") & " kg/m² < 230 kg/m²")
                         End With
-                        With write(2)
+                        With riga(2)
                             .Format.Font.Italic = True
                             .Format.Font.Bold = True
                             .AddParagraph("Verifica trasmittanza periodica necessaria")
                         End With
 
-                        write = tab.AddRow
-                        write.VerticalAlignment = VerticalAlignment.Center
-                        With write(0)
+                        riga = tab.AddRow
+                        riga.VerticalAlignment = VerticalAlignment.Center
+                        With riga(0)
                             .AddParagraph("Trasmittanza periodica")
                         End With
-                        With write(1)
+                        With riga(1)
                             .AddParagraph(parete.Yie.ToString("0.000") & " W/m²K")
                         End With
 
                         Dim YieLim As Double = 0.1
-                        write = tab.AddRow
-                        write.VerticalAlignment = VerticalAlignment.Center
-                        With write(0)
+                        riga = tab.AddRow
+                        riga.VerticalAlignment = VerticalAlignment.Center
+                        With riga(0)
                             .AddParagraph("Trasmittanza periodica limite")
                         End With
-                        With write(1)
+                        With riga(1)
                             .AddParagraph(YieLim & " W/m²K")
                         End With
-                        With write(2)
+                        With riga(2)
                             .Format.Font.Bold = True
                             .Format.Font.Color = Colors.White
                             If parete.Yie < YieLim Then
@@ -1253,25 +1253,25 @@ Public Class FrmRtfRep
                         End With
                     End If
                 Else
-                    write = tab.AddRow
-                    write.VerticalAlignment = VerticalAlignment.Center
-                    With write(0)
+                    riga = tab.AddRow
+                    riga.VerticalAlignment = VerticalAlignment.Center
+                    With riga(0)
                         .AddParagraph("Trasmittanza periodica")
                     End With
-                    With write(1)
+                    With riga(1)
                         .AddParagraph(parete.Yie.ToString("0.000") & " W/m²K")
                     End With
 
                     Dim YieLim As Double = 0.18
-                    write = tab.AddRow
-                    write.VerticalAlignment = VerticalAlignment.Center
-                    With write(0)
+                    riga = tab.AddRow
+                    riga.VerticalAlignment = VerticalAlignment.Center
+                    With riga(0)
                         .AddParagraph("Trasmittanza periodica limite")
                     End With
-                    With write(1)
+                    With riga(1)
                         .AddParagraph(YieLim & " W/m²K")
                     End With
-                    With write(2)
+                    With riga(2)
                         .Format.Font.Bold = True
                         .Format.Font.Color = Colors.White
                         If parete.Yie < YieLim Then
@@ -1312,12 +1312,12 @@ Public Class FrmRtfRep
         tab.Rows.VerticalAlignment = VerticalAlignment.Center
         Dim rig As Integer = 12
 
-        Dim write As Row = tab.AddRow
+        Dim riga As Row = tab.AddRow
         ' The chart cell spans all rig = 12 rows.
-        write.Cells(0).MergeDown = rig - 1
+        riga.Cells(0).MergeDown = rig - 1
         Dim nomefile As String = My.Computer.FileSystem.SpecialDirectories.Temp & "\graf" & ind & ".jpg"
         GraficoUrsa(Nothing, parete, 10, 20, 10, 20, 1, nomefile, 200, 200, 100)
-        write.Cells(0).AddImage(nomefile)
+        riga.Cells(0).AddImage(nomefile)
 
 
         Dim addRige As Integer = 0
@@ -1327,35 +1327,35 @@ Public Class FrmRtfRep
         If parete.materiali.Count < rig Then
             addRige = CInt((rig - parete.materiali.Count) / 2)
             For i = 1 To addRige - 1
-                write = tab.AddRow
+                riga = tab.AddRow
             Next
         End If
 
         For i = 1 To parete.materiali.Count
             'scrive la prima colonna e la seconda
-            write = tab.AddRow
+            riga = tab.AddRow
 
-            write.Cells(1).Borders.Width = 1
+            riga.Cells(1).Borders.Width = 1
 
-            write.Cells(1).AddParagraph(i.ToString)
+            riga.Cells(1).AddParagraph(i.ToString)
 
-            write.Cells(2).Borders.Width = 1
-            write.Cells(2).AddParagraph(parete.materiali(i - 1).cat)
+            riga.Cells(2).Borders.Width = 1
+            riga.Cells(2).AddParagraph(parete.materiali(i - 1).cat)
 
             ' Consecutive layers with the same descrMulti form one group. Column 3 holds the
             ' shared text, merged down over the group, and column 4 holds each layer's own descr.
             If parete.materiali(i - 1).descrMulti = "" Then
-                write.Cells(3).MergeRight = 1
-                write.Cells(3).Borders.Width = 1
-                write.Cells(3).AddParagraph(parete.materiali(i - 1).descr)
+                riga.Cells(3).MergeRight = 1
+                riga.Cells(3).Borders.Width = 1
+                riga.Cells(3).AddParagraph(parete.materiali(i - 1).descr)
             Else
                 Dim desc As String = parete.materiali(i - 1).descrMulti
-                write.Cells(3).Borders.Width = 1
+                riga.Cells(3).Borders.Width = 1
 
-                write.Cells(3).AddParagraph(parete.materiali(i - 1).descrMulti)
+                riga.Cells(3).AddParagraph(parete.materiali(i - 1).descrMulti)
 
-                write.Cells(4).Borders.Width = 1
-                write.Cells(4).AddParagraph(parete.materiali(i - 1).descr)
+                riga.Cells(4).Borders.Width = 1
+                riga.Cells(4).AddParagraph(parete.materiali(i - 1).descr)
 
                 Dim nir As Integer = 1  'numero di postazioni per righe multiple
                 Do While i + nir <= parete.materiali.Count AndAlso parete.materiali(i - 1 + nir).descrMulti = desc
@@ -1376,7 +1376,7 @@ Public Class FrmRtfRep
                     If i + nir > parete.materiali.Count Then Exit Do
                 Loop
 
-                write.Cells(3).MergeDown = nir - 1
+                riga.Cells(3).MergeDown = nir - 1
                 ' Skips the layers already written inside the group.
                 i = i + (nir - 1)
             End If
@@ -1410,96 +1410,96 @@ Public Class FrmRtfRep
             tab.Columns(i).Format.Alignment = ParagraphAlignment.Right
         Next
 
-        write = tab.AddRow
-        write.Shading.Color = Colors.LightGray
-        write.VerticalAlignment = VerticalAlignment.Center
-        write.Format.Alignment = ParagraphAlignment.Center
+        riga = tab.AddRow
+        riga.Shading.Color = Colors.LightGray
+        riga.VerticalAlignment = VerticalAlignment.Center
+        riga.Format.Alignment = ParagraphAlignment.Center
 
-        Dim pa As Paragraph = write(1).AddParagraph("s")
+        Dim pa As Paragraph = riga(1).AddParagraph("s")
         pa.AddLineBreak()
         pa.AddText("[m]")
 
-        pa = write(2).AddParagraph()
+        pa = riga(2).AddParagraph()
         ' In the Symbol font, r, l and m render as ρ, λ and μ.
         MyFont = New MigraDoc.DocumentObjectModel.Font("Symbol")
         pa.AddFormattedText("r", MyFont)
         pa.AddLineBreak()
         pa.AddText("[kg/m³]")
 
-        pa = write(3).AddParagraph()
+        pa = riga(3).AddParagraph()
         pa.AddFormattedText("l", MyFont)
         pa.AddLineBreak()
         pa.AddText("[W/mK]")
 
-        pa = write(4).AddParagraph("c")
+        pa = riga(4).AddParagraph("c")
         pa.AddLineBreak()
         pa.AddText("[J/kgK]")
 
 
-        pa = write(5).AddParagraph()
+        pa = riga(5).AddParagraph()
         pa.AddFormattedText("m", MyFont)
         pa.AddLineBreak()
         pa.AddText(" [-]")
 
-        pa = write(6).AddParagraph("M")
+        pa = riga(6).AddParagraph("M")
         mySubFont = New Font
         mySubFont.Subscript = True
         pa.AddFormattedText("s", mySubFont)
         pa.AddLineBreak()
         pa.AddText("[kg/m²]")
 
-        pa = write(7).AddParagraph("R")
+        pa = riga(7).AddParagraph("R")
         pa.AddLineBreak()
         pa.AddText("[m²K/W]")
 
-        pa = write(8).AddParagraph("S")
+        pa = riga(8).AddParagraph("S")
         pa.AddFormattedText("D", mySubFont)
         pa.AddLineBreak()
         pa.AddText("[m]")
 
-        pa = write(9).AddParagraph()
+        pa = riga(9).AddParagraph()
         pa.AddText("a")
         pa.AddLineBreak()
         pa.AddText("[m²/Ms]")
 
 
-        write = tab.AddRow
+        riga = tab.AddRow
         ' Rse sits above the layers and Rsi below them, so materiali(0) is listed on the Rse side.
-        write(7).AddParagraph(parete.Rse.ToString("0.00"))
+        riga(7).AddParagraph(parete.Rse.ToString("0.00"))
 
         For i As Integer = 1 To parete.materiali.Count
-            Dim str As ClsMateriale = parete.materiali(i - 1)
+            Dim mat As ClsMateriale = parete.materiali(i - 1)
 
-            write = tab.AddRow
-            write(0).AddParagraph(i.ToString)
+            riga = tab.AddRow
+            riga(0).AddParagraph(i.ToString)
 
-            write(1).AddParagraph(str.Spess.ToString("0.000"))
+            riga(1).AddParagraph(mat.Spess.ToString("0.000"))
 
-            write(2).AddParagraph(str.Rho.ToString("0.0"))
+            riga(2).AddParagraph(mat.Rho.ToString("0.0"))
 
-            write(3).AddParagraph(str.Lambda.ToString("0.000"))
+            riga(3).AddParagraph(mat.Lambda.ToString("0.000"))
 
-            write(4).AddParagraph(str.C.ToString("0.0"))
+            riga(4).AddParagraph(mat.C.ToString("0.0"))
 
             ' Mu = -1 prints as var.
-            If str.Mu = -1 Then
-                write(5).AddParagraph("var")
+            If mat.Mu = -1 Then
+                riga(5).AddParagraph("var")
             Else
-                write(5).AddParagraph(str.Mu.ToString("0.0"))
+                riga(5).AddParagraph(mat.Mu.ToString("0.0"))
             End If
 
-            write(6).AddParagraph(str.MassaSup.ToString("0.0"))
+            riga(6).AddParagraph(mat.MassaSup.ToString("0.0"))
 
-            write(7).AddParagraph(str.Res.ToString("0.00"))
+            riga(7).AddParagraph(mat.Res.ToString("0.00"))
 
-            write(8).AddParagraph(str.SpEq.ToString("0.00"))
+            riga(8).AddParagraph(mat.SpEq.ToString("0.00"))
 
             ' Scaled by 10^6 to match the m²/Ms header.
-            write(9).AddParagraph((1000000 * str.Diff).ToString("0.000"))
+            riga(9).AddParagraph((1000000 * mat.Diff).ToString("0.000"))
         Next
 
-        write = tab.AddRow
-        write(7).AddParagraph(parete.Rsi.ToString("0.00"))
+        riga = tab.AddRow
+        riga(7).AddParagraph(parete.Rsi.ToString("0.00"))
 
         sezione.Add(tab)
 
@@ -1509,46 +1509,46 @@ Public Class FrmRtfRep
         tab.AddColumn("1cm")
         tab.AddColumn("8cm")
 
-        write = tab.AddRow
-        write(0).MergeRight = 1
-        write(0).Format.Font.Bold = True
-        write(0).AddParagraph("Elenco simboli")
+        riga = tab.AddRow
+        riga(0).MergeRight = 1
+        riga(0).Format.Font.Bold = True
+        riga(0).AddParagraph("Elenco simboli")
 
-        write = tab.AddRow
-        write(0).AddParagraph("s")
-        write(1).AddParagraph("Spessore")
+        riga = tab.AddRow
+        riga(0).AddParagraph("s")
+        riga(1).AddParagraph("Spessore")
 
-        write = tab.AddRow
-        write(0).AddParagraph().AddFormattedText("r", MyFont)
-        write(1).AddParagraph("Densità")
+        riga = tab.AddRow
+        riga(0).AddParagraph().AddFormattedText("r", MyFont)
+        riga(1).AddParagraph("Densità")
 
-        write = tab.AddRow
-        write(0).AddParagraph().AddFormattedText("l", MyFont)
-        write(1).AddParagraph("Conduttività")
+        riga = tab.AddRow
+        riga(0).AddParagraph().AddFormattedText("l", MyFont)
+        riga(1).AddParagraph("Conduttività")
 
-        write = tab.AddRow
-        write(0).AddParagraph("c")
-        write(1).AddParagraph("Calore specifico")
+        riga = tab.AddRow
+        riga(0).AddParagraph("c")
+        riga(1).AddParagraph("Calore specifico")
 
-        write = tab.AddRow
-        write(0).AddParagraph().AddFormattedText("m", MyFont)
-        write(1).AddParagraph("Fattore di resistenza al vapore")
+        riga = tab.AddRow
+        riga(0).AddParagraph().AddFormattedText("m", MyFont)
+        riga(1).AddParagraph("Fattore di resistenza al vapore")
 
-        write = tab.AddRow
-        write(0).AddParagraph("M").AddFormattedText("s", mySubFont)
-        write(1).AddParagraph("Massa superficiale")
+        riga = tab.AddRow
+        riga(0).AddParagraph("M").AddFormattedText("s", mySubFont)
+        riga(1).AddParagraph("Massa superficiale")
 
-        write = tab.AddRow
-        write(0).AddParagraph("R")
-        write(1).AddParagraph("Resistenza termica")
+        riga = tab.AddRow
+        riga(0).AddParagraph("R")
+        riga(1).AddParagraph("Resistenza termica")
 
-        write = tab.AddRow
-        write(0).AddParagraph("S").AddFormattedText("D", mySubFont)
-        write(1).AddParagraph("Spessore equivalente d'aria")
+        riga = tab.AddRow
+        riga(0).AddParagraph("S").AddFormattedText("D", mySubFont)
+        riga(1).AddParagraph("Spessore equivalente d'aria")
 
-        write = tab.AddRow
-        write(0).AddParagraph().AddText("a")
-        write(1).AddParagraph("Diffusività")
+        riga = tab.AddRow
+        riga(0).AddParagraph().AddText("a")
+        riga(1).AddParagraph("Diffusività")
 
         sezione.Add(tab)
 
@@ -1566,113 +1566,113 @@ Public Class FrmRtfRep
         tab.Columns(3).Format.Alignment = ParagraphAlignment.Right
 
 
-        write = tab.AddRow
-        write(0).Format.Font.Bold = True
-        write(0).MergeRight = 4
+        riga = tab.AddRow
+        riga(0).Format.Font.Bold = True
+        riga(0).MergeRight = 4
 
-        write(0).AddParagraph("Parametri stazionari")
+        riga(0).AddParagraph("Parametri stazionari")
 
-        write = tab.AddRow
-        write(0).MergeRight = 2
-        write(0).AddParagraph("Spessore totale")
+        riga = tab.AddRow
+        riga(0).MergeRight = 2
+        riga(0).AddParagraph("Spessore totale")
 
-        write(3).AddParagraph(parete.Spess.ToString("0.000"))
-        write(4).AddParagraph("m")
+        riga(3).AddParagraph(parete.Spess.ToString("0.000"))
+        riga(4).AddParagraph("m")
 
-        write = tab.AddRow
-        write(0).MergeRight = 2
-        write(0).AddParagraph("Massa superficiale")
+        riga = tab.AddRow
+        riga(0).MergeRight = 2
+        riga(0).AddParagraph("Massa superficiale")
 
-        write(3).AddParagraph(parete.MassaSup.ToString("0.0"))
-        write(4).AddParagraph("kg/m²")
+        riga(3).AddParagraph(parete.MassaSup.ToString("0.0"))
+        riga(4).AddParagraph("kg/m²")
 
-        write = tab.AddRow
-        write(0).MergeRight = 2
-        write(0).AddParagraph("Massa superficiale esclusi intonaci")
+        riga = tab.AddRow
+        riga(0).MergeRight = 2
+        riga(0).AddParagraph("Massa superficiale esclusi intonaci")
 
-        write(3).AddParagraph(parete.MassaSupInt.ToString("0.0"))
-        write(4).AddParagraph("kg/m²")
+        riga(3).AddParagraph(parete.MassaSupInt.ToString("0.0"))
+        riga(4).AddParagraph("kg/m²")
 
-        write = tab.AddRow
-        write(0).MergeRight = 2
-        write(0).AddParagraph("Resistenza")
+        riga = tab.AddRow
+        riga(0).MergeRight = 2
+        riga(0).AddParagraph("Resistenza")
 
-        write(3).AddParagraph((1 / parete.U).ToString("0.00"))
-        write(4).AddParagraph("m²K/W")
+        riga(3).AddParagraph((1 / parete.U).ToString("0.00"))
+        riga(4).AddParagraph("m²K/W")
 
-        write = tab.AddRow
-        write(0).MergeRight = 2
-        write(0).AddParagraph("Trasmittanza U")
+        riga = tab.AddRow
+        riga(0).MergeRight = 2
+        riga(0).AddParagraph("Trasmittanza U")
 
-        write(3).AddParagraph(parete.U.ToString("0.00"))
-        write(4).AddParagraph("W/m²K")
+        riga(3).AddParagraph(parete.U.ToString("0.00"))
+        riga(4).AddParagraph("W/m²K")
 
         If parete.BsupE = 2 Or parete.BsupE = 3 Then
-            write = tab.AddRow
-            write(0).MergeRight = 2
-            write(0).AddParagraph("Trasmittanza struttura-terreno")
+            riga = tab.AddRow
+            riga(0).MergeRight = 2
+            riga(0).AddParagraph("Trasmittanza struttura-terreno")
 
-            write(3).AddParagraph(parete.CondSup.controTerra(parete.Orient).ToString("0.00"))
-            write(4).AddParagraph("W/m²K")
+            riga(3).AddParagraph(parete.CondSup.controTerra(parete.Orient).ToString("0.00"))
+            riga(4).AddParagraph("W/m²K")
         End If
 
         tab.AddRow()
-        write = tab.AddRow
-        write.Format.Font.Bold = True
-        write(0).AddParagraph("Parametri dinamici")
-        write(1).MergeRight = 1
-        write(1).AddParagraph("Valori invernali")
-        write(3).Format.Alignment = ParagraphAlignment.Left
-        write(3).MergeRight = 1
-        write(3).AddParagraph("Valori estivi")
+        riga = tab.AddRow
+        riga.Format.Font.Bold = True
+        riga(0).AddParagraph("Parametri dinamici")
+        riga(1).MergeRight = 1
+        riga(1).AddParagraph("Valori invernali")
+        riga(3).Format.Alignment = ParagraphAlignment.Left
+        riga(3).MergeRight = 1
+        riga(3).AddParagraph("Valori estivi")
 
-        write = tab.AddRow
-        write(0).AddParagraph("Trasmittanza periodica Yie")
-        write(1).AddParagraph(parete.ParInerz.Yie.ToString("0.00"))
-        write(2).AddParagraph("W/m²K")
-        write(3).AddParagraph(parete.ParInerz.YieEst.ToString("0.00"))
-        write(4).AddParagraph("W/m²K")
+        riga = tab.AddRow
+        riga(0).AddParagraph("Trasmittanza periodica Yie")
+        riga(1).AddParagraph(parete.ParInerz.Yie.ToString("0.00"))
+        riga(2).AddParagraph("W/m²K")
+        riga(3).AddParagraph(parete.ParInerz.YieEst.ToString("0.00"))
+        riga(4).AddParagraph("W/m²K")
 
 
-        write = tab.AddRow
-        write(0).AddParagraph("Fattore di attenuazione")
-        write(1).AddParagraph(parete.ParInerz.Fa.ToString("0.00"))
+        riga = tab.AddRow
+        riga(0).AddParagraph("Fattore di attenuazione")
+        riga(1).AddParagraph(parete.ParInerz.Fa.ToString("0.00"))
 
-        write(3).AddParagraph(parete.ParInerz.FaEst.ToString("0.00"))
+        riga(3).AddParagraph(parete.ParInerz.FaEst.ToString("0.00"))
 
-        write = tab.AddRow
-        write(0).AddParagraph("Sfasamento")
-        write(1).AddParagraph(Fix(parete.ParInerz.Phi) & "h " & (60 * (parete.ParInerz.Phi - Fix(parete.ParInerz.Phi))).ToString("0") & "'")
+        riga = tab.AddRow
+        riga(0).AddParagraph("Sfasamento")
+        riga(1).AddParagraph(Fix(parete.ParInerz.Phi) & "h " & (60 * (parete.ParInerz.Phi - Fix(parete.ParInerz.Phi))).ToString("0") & "'")
 
-        write(3).AddParagraph(Fix(parete.ParInerz.PhiEst) & "h " & (60 * (parete.ParInerz.PhiEst - Fix(parete.ParInerz.PhiEst))).ToString("0") & "'")
+        riga(3).AddParagraph(Fix(parete.ParInerz.PhiEst) & "h " & (60 * (parete.ParInerz.PhiEst - Fix(parete.ParInerz.PhiEst))).ToString("0") & "'")
 
-        write = tab.AddRow
-        write(0).AddParagraph("Capacità interna")
-        write(1).AddParagraph(parete.ParInerz.ChiInt.ToString("0.0"))
-        write(2).AddParagraph("kJ/m²K")
-        write(3).AddParagraph(parete.ParInerz.ChiIntEst.ToString("0.0"))
-        write(4).AddParagraph("kJ/m²K")
+        riga = tab.AddRow
+        riga(0).AddParagraph("Capacità interna")
+        riga(1).AddParagraph(parete.ParInerz.ChiInt.ToString("0.0"))
+        riga(2).AddParagraph("kJ/m²K")
+        riga(3).AddParagraph(parete.ParInerz.ChiIntEst.ToString("0.0"))
+        riga(4).AddParagraph("kJ/m²K")
 
-        write = tab.AddRow
-        write(0).AddParagraph("Capacità esterna")
-        write(1).AddParagraph(parete.ParInerz.ChiEst.ToString("0.0"))
-        write(2).AddParagraph("kJ/m²K")
-        write(3).AddParagraph(parete.ParInerz.ChiEstEst.ToString("0.0"))
-        write(4).AddParagraph("kJ/m²K")
+        riga = tab.AddRow
+        riga(0).AddParagraph("Capacità esterna")
+        riga(1).AddParagraph(parete.ParInerz.ChiEst.ToString("0.0"))
+        riga(2).AddParagraph("kJ/m²K")
+        riga(3).AddParagraph(parete.ParInerz.ChiEstEst.ToString("0.0"))
+        riga(4).AddParagraph("kJ/m²K")
 
-        write = tab.AddRow
-        write(0).AddParagraph("Ammettenza interna")
-        write(1).AddParagraph(parete.ParInerz.Yii.ToString("0.00"))
-        write(2).AddParagraph("W/m²K")
-        write(3).AddParagraph(parete.ParInerz.YiiEst.ToString("0.00"))
-        write(4).AddParagraph("W/m²K")
+        riga = tab.AddRow
+        riga(0).AddParagraph("Ammettenza interna")
+        riga(1).AddParagraph(parete.ParInerz.Yii.ToString("0.00"))
+        riga(2).AddParagraph("W/m²K")
+        riga(3).AddParagraph(parete.ParInerz.YiiEst.ToString("0.00"))
+        riga(4).AddParagraph("W/m²K")
 
-        write = tab.AddRow
-        write(0).AddParagraph("Ammettenza esterna")
-        write(1).AddParagraph(parete.ParInerz.Yee.ToString("0.00"))
-        write(2).AddParagraph("W/m²K")
-        write(3).AddParagraph(parete.ParInerz.YeeEst.ToString("0.00"))
-        write(4).AddParagraph("W/m²K")
+        riga = tab.AddRow
+        riga(0).AddParagraph("Ammettenza esterna")
+        riga(1).AddParagraph(parete.ParInerz.Yee.ToString("0.00"))
+        riga(2).AddParagraph("W/m²K")
+        riga(3).AddParagraph(parete.ParInerz.YeeEst.ToString("0.00"))
+        riga(4).AddParagraph("W/m²K")
 
         sezione.Add(tab)
 
@@ -1697,7 +1697,7 @@ Public Class FrmRtfRep
 
         ' The table is cloned before the date and page paragraphs are added, so the first-page
         ' header carries only the logo.
-        Dim wrCopy As Table = tabTitolo.Clone
+        Dim tabTitoloPrima As Table = tabTitolo.Clone
         wr(0).AddParagraph(Now.ToLongDateString)
         Dim pagina As MigraDoc.DocumentObjectModel.Paragraph = wr(0).AddParagraph("Pagina ")
         pagina.AddPageField()
@@ -1718,7 +1718,7 @@ Public Class FrmRtfRep
             sezione.PageSetup.OddAndEvenPagesHeaderFooter = True
             sezione.Headers.Primary.Format.Alignment = ParagraphAlignment.Center
 
-            sezione.Headers.FirstPage.Add(wrCopy.Clone)
+            sezione.Headers.FirstPage.Add(tabTitoloPrima.Clone)
 
             sezione.Headers.Primary.Add(tabTitolo.Clone)
             sezione.Headers.EvenPage.Add(tabTitolo.Clone)
