@@ -49,7 +49,7 @@ Partial Class FrmMainPan
         Me.AboutMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolTip = New System.Windows.Forms.ToolTip(Me.components)
         Me.pnlSx = New System.Windows.Forms.Panel()
-        Me.lblIDpon = New System.Windows.Forms.Label()
+        Me.lblAvanzamento = New System.Windows.Forms.Label()
         Me.prbCalc = New System.Windows.Forms.ProgressBar()
         Me.trvProg = New System.Windows.Forms.TreeView()
         Me.imlTree = New System.Windows.Forms.ImageList(Me.components)
@@ -184,7 +184,7 @@ Partial Class FrmMainPan
         'pnlSx
         '
         Me.pnlSx.BackColor = System.Drawing.Color.White
-        Me.pnlSx.Controls.Add(Me.lblIDpon)
+        Me.pnlSx.Controls.Add(Me.lblAvanzamento)
         Me.pnlSx.Controls.Add(Me.prbCalc)
         Me.pnlSx.Controls.Add(Me.trvProg)
         Me.pnlSx.Controls.Add(Me.PictureBox3)
@@ -194,15 +194,15 @@ Partial Class FrmMainPan
         Me.pnlSx.Size = New System.Drawing.Size(224, 722)
         Me.pnlSx.TabIndex = 31
         '
-        'lblIDpon
+        'lblAvanzamento
         '
-        Me.lblIDpon.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.lblIDpon.AutoSize = True
-        Me.lblIDpon.Location = New System.Drawing.Point(9, 611)
-        Me.lblIDpon.Name = "lblIDpon"
-        Me.lblIDpon.Size = New System.Drawing.Size(0, 13)
-        Me.lblIDpon.TabIndex = 34
-        Me.lblIDpon.Visible = False
+        Me.lblAvanzamento.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.lblAvanzamento.AutoSize = True
+        Me.lblAvanzamento.Location = New System.Drawing.Point(9, 611)
+        Me.lblAvanzamento.Name = "lblAvanzamento"
+        Me.lblAvanzamento.Size = New System.Drawing.Size(0, 13)
+        Me.lblAvanzamento.TabIndex = 34
+        Me.lblAvanzamento.Visible = False
         '
         'prbCalc
         '
@@ -304,7 +304,7 @@ Partial Class FrmMainPan
     Friend WithEvents mnuItemSalvaNome As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents EsciToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents lblIDpon As System.Windows.Forms.Label
+    Friend WithEvents lblAvanzamento As System.Windows.Forms.Label
     Friend WithEvents prbCalc As System.Windows.Forms.ProgressBar
     Friend WithEvents ArchivioMaterialiToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem2 As ToolStripSeparator

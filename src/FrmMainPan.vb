@@ -122,7 +122,7 @@ Public Class FrmMainPan
 
     End Sub
 
-    Private Sub MnuItemNuovoOpa_Click(sender As Object, e As EventArgs) Handles mnuItemNuovo.Click
+    Private Sub MnuItemNuovo_Click(sender As Object, e As EventArgs) Handles mnuItemNuovo.Click
 
         ' The save prompt appears only when structures exist. Cancel leaves the current project
         ' untouched.
@@ -153,7 +153,7 @@ Public Class FrmMainPan
 
     End Sub
 
-    Private Sub MnuItemApriOpa_Click(sender As Object, e As EventArgs) Handles mnuItemApri.Click
+    Private Sub MnuItemApri_Click(sender As Object, e As EventArgs) Handles mnuItemApri.Click
 
         Dim q As DialogResult
 
@@ -228,7 +228,7 @@ Public Class FrmMainPan
 
     End Sub
 
-    Private Sub MnuOpa_DoubleClick(sender As Object, e As EventArgs) Handles mnuProg.DoubleClick
+    Private Sub MnuProg_DoubleClick(sender As Object, e As EventArgs) Handles mnuProg.DoubleClick
 
         PulisciForm()
         pnlSx.Visible = False

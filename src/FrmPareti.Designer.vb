@@ -40,7 +40,7 @@ Partial Class FrmPareti
         Me.colElim = New System.Windows.Forms.DataGridViewButtonColumn()
         Me.colSalva = New System.Windows.Forms.DataGridViewButtonColumn()
         Me.btnAgg = New System.Windows.Forms.Button()
-        Me.frmArch = New System.Windows.Forms.Button()
+        Me.btnArch = New System.Windows.Forms.Button()
         Me.Label9 = New System.Windows.Forms.Label()
         Me.btnGiu = New System.Windows.Forms.Button()
         Me.btnSu = New System.Windows.Forms.Button()
@@ -192,14 +192,14 @@ Partial Class FrmPareti
         Me.btnAgg.Text = "Aggiungi nuovo"
         Me.btnAgg.UseVisualStyleBackColor = True
         '
-        'frmArch
+        'btnArch
         '
-        Me.frmArch.Location = New System.Drawing.Point(139, 66)
-        Me.frmArch.Name = "frmArch"
-        Me.frmArch.Size = New System.Drawing.Size(80, 40)
-        Me.frmArch.TabIndex = 64
-        Me.frmArch.Text = "Aggiungi da archivio"
-        Me.frmArch.UseVisualStyleBackColor = True
+        Me.btnArch.Location = New System.Drawing.Point(139, 66)
+        Me.btnArch.Name = "btnArch"
+        Me.btnArch.Size = New System.Drawing.Size(80, 40)
+        Me.btnArch.TabIndex = 64
+        Me.btnArch.Text = "Aggiungi da archivio"
+        Me.btnArch.UseVisualStyleBackColor = True
         '
         'Label9
         '
@@ -403,7 +403,7 @@ Partial Class FrmPareti
         Me.Controls.Add(Me.btnAgg)
         Me.Controls.Add(Me.grdPareti)
         Me.Controls.Add(Me.Label9)
-        Me.Controls.Add(Me.frmArch)
+        Me.Controls.Add(Me.btnArch)
         Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Name = "FrmPareti"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -426,7 +426,7 @@ Partial Class FrmPareti
     End Sub
     Friend WithEvents grdPareti As System.Windows.Forms.DataGridView
     Friend WithEvents btnAgg As System.Windows.Forms.Button
-    Friend WithEvents frmArch As System.Windows.Forms.Button
+    Friend WithEvents btnArch As System.Windows.Forms.Button
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents Column7 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -30,7 +30,7 @@ Public Class FrmPareti
         End If
     End Sub
 
-    Private Sub FrmProg_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
+    Private Sub FrmPareti_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
         ' The grid is rebuilt on every activation, so changes made in other forms show when this
         ' one comes back into focus.
         Aggiorna()
@@ -177,7 +177,7 @@ Public Class FrmPareti
 
     End Sub
 
-    Private Sub FrmArch_Click(sender As Object, e As EventArgs) Handles frmArch.Click
+    Private Sub BtnArch_Click(sender As Object, e As EventArgs) Handles btnArch.Click
 
         FrmApriPar.ShowDialog()
         ' Nothing here means no structure was chosen from the archive.
@@ -203,13 +203,13 @@ Public Class FrmPareti
             ' The first row cannot move up. After the swap the grid is rebuilt, so the moved row
             ' is selected again at its new index.
             If i < 1 Then Exit Sub
-            Dim str As ClsParetePan
-            str = prog.pareti.Item(i - 1)
+            Dim par As ClsParetePan
+            par = prog.pareti.Item(i - 1)
             prog.pareti.Item(i - 1) = prog.pareti.Item(i)
-            prog.pareti.Item(i) = str
+            prog.pareti.Item(i) = par
             Aggiorna()
             FrmMainPan.AggiornaNodo(prog.pareti.Item(i - 1), i)
-            FrmMainPan.AggiornaNodo(str, i + 1)
+            FrmMainPan.AggiornaNodo(par, i + 1)
             grdPareti.CurrentCell = grdPareti.Rows(i - 1).Cells(0)
         End If
     End Sub
@@ -219,13 +219,13 @@ Public Class FrmPareti
             Dim i As Integer = grdPareti.CurrentCell.RowIndex
             ' The last row cannot move down.
             If i >= grdPareti.Rows.Count - 1 Then Exit Sub
-            Dim str As ClsParetePan
-            str = prog.pareti.Item(i)
+            Dim par As ClsParetePan
+            par = prog.pareti.Item(i)
             prog.pareti.Item(i) = prog.pareti.Item(i + 1)
-            prog.pareti.Item(i + 1) = str
+            prog.pareti.Item(i + 1) = par
             Aggiorna()
             FrmMainPan.AggiornaNodo(prog.pareti.Item(i), i + 1)
-            FrmMainPan.AggiornaNodo(str, i + 2)
+            FrmMainPan.AggiornaNodo(par, i + 2)
             grdPareti.CurrentCell = grdPareti.Rows(i + 1).Cells(0)
         End If
     End Sub

@@ -623,7 +623,7 @@ Module modIO
             For Each p As ClsParetePan In prog.pareti
                 i += 1
                 .prbCalc.Value = i
-                .lblIDpon.Text = "Struttura " & i & " su " & prog.pareti.Count
+                .lblAvanzamento.Text = "Struttura " & i & " su " & prog.pareti.Count
                 ' Walls are numbered 1..n by list position, the order ApriProg depends on.
                 p.Salva(cnn, "pareti", "paretiMat", "IDpar", i, "", 0)
                 ' Lets the progress bar and label repaint during the loop.
@@ -722,7 +722,7 @@ Module modIO
         With FrmMainPan
             .prbCalc.Visible = True
             .prbCalc.Maximum = prog.pareti.Count
-            .lblIDpon.Visible = True
+            .lblAvanzamento.Visible = True
             For i As Integer = 1 To prog.pareti.Count
                 .prbCalc.Value = i
                 bProg = SalvaParArch(i, bProg)
@@ -731,7 +731,7 @@ Module modIO
                 End If
             Next
             .prbCalc.Visible = False
-            .lblIDpon.Visible = False
+            .lblAvanzamento.Visible = False
         End With
         Return bProg
     End Function

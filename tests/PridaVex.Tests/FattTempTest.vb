@@ -41,7 +41,7 @@ Public Class FattTempTest
         ' Le condizioni interne cambiate contano nell'elenco delle strutture e alla riapertura.
         prog.condInt.PhiI = 75
         Dim elenco As New FrmPareti
-        Attiva(elenco, "FrmProg_Activated")
+        Attiva(elenco, "FrmPareti_Activated")
         Assert.Equal(CByte(1), p.BmuffaSup)
         Assert.Equal({"gennaio", "0.948", "0.863", "Verifica non superata"}, esito())
         Assert.Equal("4.81", frm.grdVerif.Rows(3).Cells(1).Value)

@@ -118,7 +118,7 @@ Public Class StruttureTest
         For Each d In {"A", "B", "C", "D"}
             prog.pareti.Add(New ClsParetePan(prog.clima) With {.descr = d})
         Next
-        Gestore(frm, "FrmProg_Activated", frm, EventArgs.Empty)
+        Gestore(frm, "FrmPareti_Activated", frm, EventArgs.Empty)
         frm.grdPareti.CurrentCell = frm.grdPareti.Rows(1).Cells(0)
         For Each nome In {"BtnGiu_Click", "BtnGiu_Click", "BtnSu_Click"}
             Gestore(frm, nome, frm, EventArgs.Empty)
