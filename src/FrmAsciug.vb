@@ -88,7 +88,7 @@ Public Class FrmAsciug
         Dim ptj As Integer
         Dim ptk As Integer
         Dim nInterf As Integer
-        Dim ordina As Integer
+        Dim ordinata As Integer
         Dim Colore As Integer
         Dim x2 As Single
         Dim x1 As Single
@@ -101,7 +101,7 @@ Public Class FrmAsciug
         Dim height = 150           'altezza effettiva del grafico in pixel  [20]
         Dim oLeft = 30
         Dim oTop = 30
-        ordina = oTop
+        ordinata = oTop
         'arrotondo al decimo
         cMa = Math.Round(VAP.MaMax, 1)
         Do Until cMa >= VAP.MaMax
@@ -172,7 +172,7 @@ Public Class FrmAsciug
                         ptk = Colore - 4 * pti - 2 * ptj
                     End If
                     'scrivo il numero dell'interfaccia corrispondente al grafico
-                    ordina += (ft.Height() + 4)
+                    ordinata += (ft.Height() + 4)
                     x1 = oLeft
                     ' Ma must hold nrMesi + 1 values, from index 0 to nrMesi.
                     y1 = CInt(oTop + height - interf.Ma(0) * height / cMa)
@@ -181,8 +181,8 @@ Public Class FrmAsciug
                     Brush1.Dispose()
                     Brush1 = New SolidBrush(Penna.Color)
                     ' & binds looser than -, so nInterf - 1 is computed before joining the text.
-                    g.DrawString("Interfaccia " & nInterf - 1, ft, Brush1, oLeft + width + 61, ordina - ft.GetHeight / 2, sf)
-                    g.DrawLine(Penna, oLeft + width + 30, ordina, oLeft + width + 60, ordina)
+                    g.DrawString("Interfaccia " & nInterf - 1, ft, Brush1, oLeft + width + 61, ordinata - ft.GetHeight / 2, sf)
+                    g.DrawLine(Penna, oLeft + width + 30, ordinata, oLeft + width + 60, ordinata)
                     For pti = 1 To nrMesi
                         x2 = x1 + dx
                         y2 = CInt(oTop + height - interf.Ma(pti) * height / cMa)

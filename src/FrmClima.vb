@@ -14,12 +14,12 @@ Public Class FrmClima
         Me.MdiParent = FrmMainPan
         Me.Size = FrmMainPan.MisuraInt
 
-        Dim dbC5 As Data.OleDb.OleDbCommand
+        Dim cmd As Data.OleDb.OleDbCommand
         Dim reg As Data.OleDb.OleDbDataReader
 
-        dbC5 = New Data.OleDb.OleDbCommand("SELECT ID,sigla,prov FROM prov ORDER BY prov", prog.clima.ConnCli)
+        cmd = New Data.OleDb.OleDbCommand("SELECT ID,sigla,prov FROM prov ORDER BY prov", prog.clima.ConnCli)
 
-        reg = dbC5.ExecuteReader()
+        reg = cmd.ExecuteReader()
 
         If Not reg.IsClosed Then
 
@@ -87,8 +87,8 @@ Public Class FrmClima
     Private Sub Carica()
 
         Dim cli As ClsClima = prog.clima
-        Dim oggg As Object
-        Dim itemg As ClsCboItem
+        Dim ogg As Object
+        Dim item As ClsCboItem
 
         Dim altc As Double = cli.Alt
         ' Read before the combos are set, because selecting cboProv resets cboProv2 to index 0 and
@@ -117,11 +117,11 @@ Public Class FrmClima
             End If
         Next
 
-        For Each oggg In cboComune.Items
+        For Each ogg In cboComune.Items
 
-            itemg = CType(oggg, ClsCboItem)
-            If itemg.indice = cli.IDcomune Then
-                cboComune.SelectedItem = itemg
+            item = CType(ogg, ClsCboItem)
+            If item.indice = cli.IDcomune Then
+                cboComune.SelectedItem = item
                 Exit For
             End If
 
@@ -151,7 +151,7 @@ Public Class FrmClima
 
         Dim item As ClsCboItem
 
-        Dim dbC4 As Data.OleDb.OleDbCommand
+        Dim cmd As Data.OleDb.OleDbCommand
         Dim reg As Data.OleDb.OleDbDataReader
 
         Dim ProvConf As String
@@ -162,13 +162,13 @@ Public Class FrmClima
         prog.clima.Sigla = cboProv.SelectedItem.ToString.Substring(0, 2)
         ScriviCoord()
 
-        dbC4 = New Data.OleDb.OleDbCommand("", prog.clima.ConnCli)
+        cmd = New Data.OleDb.OleDbCommand("", prog.clima.ConnCli)
 
         cboComune.Items.Clear()
-        dbC4.CommandText = "SELECT ID, sigla, comune FROM comuni WHERE sigla = ? ORDER BY comune"
-        dbC4.Parameters.AddWithValue("sigla", prog.clima.Sigla)
+        cmd.CommandText = "SELECT ID, sigla, comune FROM comuni WHERE sigla = ? ORDER BY comune"
+        cmd.Parameters.AddWithValue("sigla", prog.clima.Sigla)
 
-        reg = dbC4.ExecuteReader
+        reg = cmd.ExecuteReader
 
         Do While reg.Read()
             item = New ClsCboItem
@@ -191,9 +191,9 @@ Public Class FrmClima
 
         ' Still uses the sigla parameter added for the comuni query, which is why Parameters is
         ' not cleared before this query.
-        dbC4.CommandText = "SELECT * FROM confProv WHERE sigla = ? ORDER BY siglaConf"
+        cmd.CommandText = "SELECT * FROM confProv WHERE sigla = ? ORDER BY siglaConf"
 
-        reg = dbC4.ExecuteReader
+        reg = cmd.ExecuteReader
 
         Do While reg.Read()
             ProvConf = ProvConf & "?,"
@@ -204,16 +204,16 @@ Public Class FrmClima
         ' row: with none, the length is 0 and Substring(0, -1) throws.
         ProvConf = ProvConf.Substring(0, ProvConf.Length - 1)
 
-        dbC4.CommandText = "SELECT sigla, prov FROM prov WHERE sigla IN ( " & ProvConf & " ) ORDER BY sigla"
+        cmd.CommandText = "SELECT sigla, prov FROM prov WHERE sigla IN ( " & ProvConf & " ) ORDER BY sigla"
         ' OLE DB binds "?" by position, not by name. The sigla parameter left over from the
         ' earlier queries must go, and the values must be added in ListaConf order.
-        dbC4.Parameters.Clear()
+        cmd.Parameters.Clear()
         For Each siglaConf As String In ListaConf
-            dbC4.Parameters.AddWithValue("sigla", siglaConf)
+            cmd.Parameters.AddWithValue("sigla", siglaConf)
         Next
 
 
-        reg = dbC4.ExecuteReader()
+        reg = cmd.ExecuteReader()
 
         Do While reg.Read()
             cboProv2.Items.Add(reg("sigla").ToString & " - " & reg("prov").ToString)

@@ -840,12 +840,12 @@ Public Class FrmParete
 
     Private Sub TxtRsi_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRsi.TextChanged, txtRse.TextChanged
         If bLoading Then Exit Sub
-        Dim others As TextBox = CType(sender, TextBox)
+        Dim txt As TextBox = CType(sender, TextBox)
         ' Tag "e" marks txtRse; any other Tag goes to Rsi.
-        If others.Tag.ToString = "e" Then
-            parete.Rse = Val(ZenvozoUtil.VirgPunto(others.Text))
+        If txt.Tag.ToString = "e" Then
+            parete.Rse = Val(ZenvozoUtil.VirgPunto(txt.Text))
         Else
-            parete.Rsi = Val(ZenvozoUtil.VirgPunto(others.Text))
+            parete.Rsi = Val(ZenvozoUtil.VirgPunto(txt.Text))
         End If
         AggiornaDati()
     End Sub

@@ -322,7 +322,7 @@ Module modIO
 
 #End Region
     'Stringa di connessione al db
-#Region "Manage References"
+#Region "Connessione"
     Private Function StringaConn(tc As TipoConn, sFile As String, Optional psswd As String = "") As String
         Dim conn As String = ""
         ' Every caller shown passes OleDb, which gives a Jet connection string. The password is
