@@ -110,143 +110,143 @@ Public Class FrmParete
             End If
         End With
         If provDato = "ute" Or provDato = "ursa" Then
-            Dim cmdUte As OleDb.OleDbCommand = New OleDb.OleDbCommand
+            Dim cmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
             Dim valPar As String
             If provDato = "ute" Then
                 sqlStr = "SELECT * FROM materiali WHERE cat = ? ORDER BY ID"
                 valPar = cat
-                cmdUte.Connection = connUte
+                cmd.Connection = connUte
             Else
                 sqlStr = "SELECT * FROM materiali WHERE tipo = ? AND nr<1 ORDER BY ID"
                 ' tipoUrsa stays Nothing until a product is picked in cboUrsa. The empty string
                 ' makes sure the parameter always has a value.
                 valPar = If(tipoUrsa, "")
-                cmdUte.Connection = connUrsa
+                cmd.Connection = connUrsa
             End If
-            cmdUte.CommandText = sqlStr
-            cmdUte.Parameters.AddWithValue("@par", valPar)
-            Dim recUte As OleDb.OleDbDataReader
+            cmd.CommandText = sqlStr
+            cmd.Parameters.AddWithValue("@par", valPar)
+            Dim rec As OleDb.OleDbDataReader
             Try
-                recUte = cmdUte.ExecuteReader
+                rec = cmd.ExecuteReader
             Catch Eccez As Exception
                 ' The repair statements take no parameters, so the list is emptied here and the
                 ' parameter is added again before the retry.
-                cmdUte.Parameters.Clear()
+                cmd.Parameters.Clear()
                 If Eccez.Message Like "*trovare la tabella*" Or Eccez.Message Like "*cannot find*" Then
-                    CreaTabMateriali(cmdUte.Connection)
+                    CreaTabMateriali(cmd.Connection)
                 End If
                 If Eccez.Message Like "*Nessun valore specificato per alcuni parametri necessari*" Then
                     ' Each rename has its own Try, so a column already renamed, whose ALTER fails,
                     ' does not stop the other renames.
                     Try
-                        cmdUte.CommandText = "ALTER TABLE materiali ADD ID INTEGER DEFAULT 0"
-                        cmdUte.ExecuteNonQuery()
-                        cmdUte.CommandText = "UPDATE materiali SET ID=ind"
-                        cmdUte.ExecuteNonQuery()
-                        cmdUte.CommandText = "ALTER TABLE materiali DROP COLUMN ind"
-                        cmdUte.ExecuteNonQuery()
+                        cmd.CommandText = "ALTER TABLE materiali ADD ID INTEGER DEFAULT 0"
+                        cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE materiali SET ID=ind"
+                        cmd.ExecuteNonQuery()
+                        cmd.CommandText = "ALTER TABLE materiali DROP COLUMN ind"
+                        cmd.ExecuteNonQuery()
                     Catch ex As Exception
                         'nulla
                     End Try
                     Try
-                        cmdUte.CommandText = "ALTER TABLE materiali ADD descr VARCHAR(255)"
-                        cmdUte.ExecuteNonQuery()
-                        cmdUte.CommandText = "UPDATE materiali SET descr=nome"
-                        cmdUte.ExecuteNonQuery()
-                        cmdUte.CommandText = "ALTER TABLE materiali DROP COLUMN nome"
-                        cmdUte.ExecuteNonQuery()
+                        cmd.CommandText = "ALTER TABLE materiali ADD descr VARCHAR(255)"
+                        cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE materiali SET descr=nome"
+                        cmd.ExecuteNonQuery()
+                        cmd.CommandText = "ALTER TABLE materiali DROP COLUMN nome"
+                        cmd.ExecuteNonQuery()
                     Catch ex As Exception
                         'nulla
                     End Try
                     Try
-                        cmdUte.CommandText = "ALTER TABLE materiali ADD spess INTEGER DEFAULT 0"
-                        cmdUte.ExecuteNonQuery()
-                        cmdUte.CommandText = "UPDATE materiali SET spess=spessore"
-                        cmdUte.ExecuteNonQuery()
-                        cmdUte.CommandText = "ALTER TABLE materiali DROP COLUMN spessore"
-                        cmdUte.ExecuteNonQuery()
+                        cmd.CommandText = "ALTER TABLE materiali ADD spess INTEGER DEFAULT 0"
+                        cmd.ExecuteNonQuery()
+                        cmd.CommandText = "UPDATE materiali SET spess=spessore"
+                        cmd.ExecuteNonQuery()
+                        cmd.CommandText = "ALTER TABLE materiali DROP COLUMN spessore"
+                        cmd.ExecuteNonQuery()
                     Catch ex As Exception
                         'nulla
                     End Try
                 End If
-                cmdUte.CommandText = sqlStr
-                cmdUte.Parameters.AddWithValue("@par", valPar)
-                recUte = cmdUte.ExecuteReader
+                cmd.CommandText = sqlStr
+                cmd.Parameters.AddWithValue("@par", valPar)
+                rec = cmd.ExecuteReader
             End Try
-            If Not recUte.IsClosed Then
+            If Not rec.IsClosed Then
                 With grdMat
                     .Rows.Clear()
                     i = 0
-                    Do While recUte.Read
+                    Do While rec.Read
                         i += 1
                         ' i counts every record read, so after the loop it holds the total. Only
                         ' records iIni+1 to iIni+nRec become rows, e.g. iIni 50 and nRec 50 show
                         ' records 51-100.
                         If i > iIni And i <= iIni + nRec Then
                             .Rows.Add()
-                            .Rows(.RowCount - 1).HeaderCell.Value = recUte.Item("ID").ToString
-                            .Rows(.RowCount - 1).Cells(0).Value = recUte.Item("descr")
+                            .Rows(.RowCount - 1).HeaderCell.Value = rec.Item("ID").ToString
+                            .Rows(.RowCount - 1).Cells(0).Value = rec.Item("descr")
                             If provDato = "ute" Or provDato = "ursa" Then
-                                .Rows(.RowCount - 1).Cells(1).Value = CDbl(recUte.Item("rho")).ToString("0.00")
-                                .Rows(.RowCount - 1).Cells(2).Value = CDbl(recUte.Item("lambda")).ToString("0.000")
+                                .Rows(.RowCount - 1).Cells(1).Value = CDbl(rec.Item("rho")).ToString("0.00")
+                                .Rows(.RowCount - 1).Cells(2).Value = CDbl(rec.Item("lambda")).ToString("0.000")
                                 ' Both values are derived from the stored thickness: spess 0.10 m
                                 ' and rho 30 give 3.0 kg/m², and lambda 0.035 gives 2.86 m²K/W.
                                 ' Double division by a zero lambda yields infinity, not an
                                 ' exception.
-                                .Rows(.RowCount - 1).Cells(3).Value = (CDbl(recUte.Item("spess")) * CDbl(recUte.Item("rho"))).ToString("0.0")
-                                .Rows(.RowCount - 1).Cells(4).Value = (CDbl(recUte.Item("spess")) / CDbl(recUte.Item("lambda"))).ToString("0.00")
+                                .Rows(.RowCount - 1).Cells(3).Value = (CDbl(rec.Item("spess")) * CDbl(rec.Item("rho"))).ToString("0.0")
+                                .Rows(.RowCount - 1).Cells(4).Value = (CDbl(rec.Item("spess")) / CDbl(rec.Item("lambda"))).ToString("0.00")
                             Else
-                                .Rows(.RowCount - 1).Cells(1).Value = recUte.Item("rho")
-                                .Rows(.RowCount - 1).Cells(2).Value = recUte.Item("lambda")
-                                .Rows(.RowCount - 1).Cells(3).Value = recUte.Item("massaSup")
-                                .Rows(.RowCount - 1).Cells(4).Value = CDbl(recUte.Item("res")).ToString("0.00")
+                                .Rows(.RowCount - 1).Cells(1).Value = rec.Item("rho")
+                                .Rows(.RowCount - 1).Cells(2).Value = rec.Item("lambda")
+                                .Rows(.RowCount - 1).Cells(3).Value = rec.Item("massaSup")
+                                .Rows(.RowCount - 1).Cells(4).Value = CDbl(rec.Item("res")).ToString("0.00")
                             End If
-                            .Rows(.RowCount - 1).Cells(5).Value = CDbl(recUte.Item("C")).ToString("0.00")
-                            .Rows(.RowCount - 1).Cells(6).Value = recUte.Item("mu")
+                            .Rows(.RowCount - 1).Cells(5).Value = CDbl(rec.Item("C")).ToString("0.00")
+                            .Rows(.RowCount - 1).Cells(6).Value = rec.Item("mu")
                         End If
                     Loop
-                    recUte.Close()
+                    rec.Close()
                 End With
             End If
         Else
-            Dim cmdUte As OleDb.OleDbCommand = New OleDb.OleDbCommand
-            Dim recUte As OleDb.OleDbDataReader
+            Dim cmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
+            Dim rec As OleDb.OleDbDataReader
             sqlStr = "SELECT * FROM materiali WHERE cat = ? AND norma=? ORDER BY ID"
-            cmdUte.Connection = conn
-            cmdUte.CommandText = sqlStr
-            cmdUte.Parameters.AddWithValue("@cat", cat)
-            cmdUte.Parameters.AddWithValue("@norma", provDato)
+            cmd.Connection = conn
+            cmd.CommandText = sqlStr
+            cmd.Parameters.AddWithValue("@cat", cat)
+            cmd.Parameters.AddWithValue("@norma", provDato)
             Try
-                recUte = cmdUte.ExecuteReader
+                rec = cmd.ExecuteReader
             Catch ex As Exception
                 Exit Sub
             End Try
-            If Not recUte.IsClosed Then
+            If Not rec.IsClosed Then
                 With grdMat
                     .Rows.Clear()
                     i = 0
-                    Do While recUte.Read
+                    Do While rec.Read
                         i += 1
                         If i > iIni And i <= iIni + nRec Then
                             .Rows.Add()
-                            .Rows(.RowCount - 1).HeaderCell.Value = recUte.Item("ID").ToString
-                            .Rows(.RowCount - 1).Cells(0).Value = recUte.Item("descr")
+                            .Rows(.RowCount - 1).HeaderCell.Value = rec.Item("ID").ToString
+                            .Rows(.RowCount - 1).Cells(0).Value = rec.Item("descr")
                             If provDato = "ute" Then
-                                .Rows(.RowCount - 1).Cells(1).Value = CDbl(recUte.Item("rho")).ToString("0.00")
-                                .Rows(.RowCount - 1).Cells(2).Value = CDbl(recUte.Item("lambda")).ToString("0.000")
-                                .Rows(.RowCount - 1).Cells(3).Value = (CDbl(recUte.Item("spess")) * CDbl(recUte.Item("rho"))).ToString("0.0")
-                                .Rows(.RowCount - 1).Cells(4).Value = (CDbl(recUte.Item("spess")) / CDbl(recUte.Item("lambda"))).ToString("0.00")
+                                .Rows(.RowCount - 1).Cells(1).Value = CDbl(rec.Item("rho")).ToString("0.00")
+                                .Rows(.RowCount - 1).Cells(2).Value = CDbl(rec.Item("lambda")).ToString("0.000")
+                                .Rows(.RowCount - 1).Cells(3).Value = (CDbl(rec.Item("spess")) * CDbl(rec.Item("rho"))).ToString("0.0")
+                                .Rows(.RowCount - 1).Cells(4).Value = (CDbl(rec.Item("spess")) / CDbl(rec.Item("lambda"))).ToString("0.00")
                             Else
-                                .Rows(.RowCount - 1).Cells(1).Value = recUte.Item("rho")
-                                .Rows(.RowCount - 1).Cells(2).Value = recUte.Item("lambda")
-                                .Rows(.RowCount - 1).Cells(3).Value = recUte.Item("massaSup")
-                                .Rows(.RowCount - 1).Cells(4).Value = CDbl(recUte.Item("res")).ToString("0.00")
+                                .Rows(.RowCount - 1).Cells(1).Value = rec.Item("rho")
+                                .Rows(.RowCount - 1).Cells(2).Value = rec.Item("lambda")
+                                .Rows(.RowCount - 1).Cells(3).Value = rec.Item("massaSup")
+                                .Rows(.RowCount - 1).Cells(4).Value = CDbl(rec.Item("res")).ToString("0.00")
                             End If
-                            .Rows(.RowCount - 1).Cells(5).Value = CDbl(recUte.Item("C")).ToString("0.00")
-                            .Rows(.RowCount - 1).Cells(6).Value = recUte.Item("mu")
+                            .Rows(.RowCount - 1).Cells(5).Value = CDbl(rec.Item("C")).ToString("0.00")
+                            .Rows(.RowCount - 1).Cells(6).Value = rec.Item("mu")
                         End If
                     Loop
-                    recUte.Close()
+                    rec.Close()
                 End With
             End If
 
