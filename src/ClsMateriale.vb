@@ -315,7 +315,7 @@ Public Class ClsMateriale
             mDiff = mLambda / (mRho * mC)
             ' P is the thickness over the penetration depth for an 86400 s period. Example:
             ' thickness 0.2, lambda 1, rho 2000, c 1000 give P = sqrt(pi*80000/86400) = 1.71.
-            P = Math.Sqrt(Math.PI * mSpess * mSpess * mRho * mC / (86400 * mLambda))
+            P = Math.Sqrt(Math.PI * mSpess * mSpess * mRho * mC / (periodo * mLambda))
             mMatr.Z11.Re = Math.Cos(P) * Ch(P)
             mMatr.Z11.Im = Math.Sin(P) * Sh(P)
             mMatr.Z12.Re = -mSpess * (Ch(P) * Math.Sin(P) + Sh(P) * Math.Cos(P)) / (2 * P * mLambda)
